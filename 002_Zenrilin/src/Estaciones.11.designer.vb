@@ -1,0 +1,82 @@
+Partial Class Estaciones
+    Inherits System.Windows.Forms.Form
+#Region "Código generado por el Diseñador de Windows Forms "
+
+    Public WithEvents _LabelED_6 As System.Windows.Forms.Label
+    Public WithEvents _LabelED_5 As System.Windows.Forms.Label
+    Public WithEvents _LabelED_4 As System.Windows.Forms.Label
+    Public WithEvents _LabelED_3 As System.Windows.Forms.Label
+    Public WithEvents _LabelED_2 As System.Windows.Forms.Label
+    Public WithEvents _LabelED_1 As System.Windows.Forms.Label
+    Public WithEvents _LabelED_0 As System.Windows.Forms.Label
+    Public WithEvents _SSTab_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents Nemos_Container As System.Windows.Forms.Panel
+    Public WithEvents FrameDescargas As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelMiercoles As System.Windows.Forms.Label
+    Friend WithEvents LabelDomingo As System.Windows.Forms.Label
+    Friend WithEvents LabelSabado As System.Windows.Forms.Label
+    Friend WithEvents LabelViernes As System.Windows.Forms.Label
+    Friend WithEvents LabelJueves As System.Windows.Forms.Label
+    Friend WithEvents LabelMartes As System.Windows.Forms.Label
+    Friend WithEvents LabelLunes As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents ComboSemanas As System.Windows.Forms.ComboBox
+    Public WithEvents DTPicker As System.Windows.Forms.DateTimePicker
+    Public WithEvents CheckLun As System.Windows.Forms.CheckBox
+    Public WithEvents CheckMar As System.Windows.Forms.CheckBox
+    Public WithEvents CheckMie As System.Windows.Forms.CheckBox
+    Public WithEvents CheckJue As System.Windows.Forms.CheckBox
+    Public WithEvents CheckVie As System.Windows.Forms.CheckBox
+    Public WithEvents CheckSab As System.Windows.Forms.CheckBox
+    Public WithEvents CheckDom As System.Windows.Forms.CheckBox
+    Public WithEvents LabelHora As System.Windows.Forms.Label
+    Public WithEvents LabelName As System.Windows.Forms.Label
+    Public WithEvents RP_Auto As System.Windows.Forms.CheckBox
+    Friend WithEvents configure_geo_position As System.Windows.Forms.Button
+    Public WithEvents Pass As System.Windows.Forms.TextBox
+    Public WithEvents LabelPass As System.Windows.Forms.Label
+    Public WithEvents Grupo As System.Windows.Forms.TextBox
+    Public WithEvents LabelGrupo As System.Windows.Forms.Label
+    Public WithEvents Phone As System.Windows.Forms.TextBox
+    Public WithEvents LabelPhone As System.Windows.Forms.Label
+    Public WithEvents Nombre As System.Windows.Forms.TextBox
+    Friend WithEvents _SSTab_TabPage6 As System.Windows.Forms.TabPage
+    Public WithEvents _EA_Name_0 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Name_1 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Name_2 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Name_3 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Unit_0 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Unit_1 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Unit_2 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Unit_3 As System.Windows.Forms.TextBox
+    Public WithEvents _LabelEA_0 As System.Windows.Forms.Label
+    Public WithEvents _LabelEA_1 As System.Windows.Forms.Label
+    Public WithEvents _LabelEA_2 As System.Windows.Forms.Label
+    Public WithEvents _LabelEA_3 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_EA0 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_EA1 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_EA2 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_EA3 As System.Windows.Forms.Label
+    Friend WithEvents PanelMatematicos As System.Windows.Forms.Panel
+    Public WithEvents _MATH_Name_0 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Name_1 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Name_2 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Name_3 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Unit_0 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Unit_1 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Unit_2 As System.Windows.Forms.TextBox
+    Public WithEvents _MATH_Unit_3 As System.Windows.Forms.TextBox
+    Public WithEvents _LabelMath_0 As System.Windows.Forms.Label
+    Public WithEvents _LabelMath_1 As System.Windows.Forms.Label
+    Public WithEvents _LabelMath_2 As System.Windows.Forms.Label
+    Public WithEvents _LabelMath_3 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_Math0 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_Math1 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_Math2 As System.Windows.Forms.Label
+    Public WithEvents _LabelUnit_Math3 As System.Windows.Forms.Label
+    Public WithEvents _EA_Name_4 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Name_5 As System.Windows.Forms.TextBox
+    Public WithEvents _EA_Name_6 As System.Windows.Forms.TextBox
+
+#End Region
+End Class
