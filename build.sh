@@ -1,0 +1,14 @@
+#!/usr/bin/env bash
+# Builds every part that compiles and runs the tests under Mono.
+set -euo pipefail
+cd "$(dirname "$0")"
+export MONO_IOMAP=all LANG=es_ES.UTF-8
+for p in \
+  003_FentaNix/src/FentaNix.vbproj \
+  ; do
+  dotnet build "$p" -nologo -v q
+done
+if [ -f tests/Tests.vbproj ]; then
+  dotnet build tests/Tests.vbproj -nologo -v q
+  xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/Tests.dll
+fi
