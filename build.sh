@@ -5,6 +5,8 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all LANG=es_ES.UTF-8
 for p in \
   003_FentaNix/src/FentaNix.vbproj \
+  stubs/IniProfile/IniProfile.vbproj \
+  007_PorDefecto/src/PorDefecto.vbproj \
   ; do
   dotnet build "$p" -nologo -v q
 done

@@ -5,54 +5,7 @@ Imports System
 Imports System.Runtime.InteropServices
 
 
-Module IniTools
-
-    Private Declare Function GetPrivateProfileSection Lib "kernel32" _
-        Alias "GetPrivateProfileSectionA" (ByVal lpAppName As String, _
-        ByVal lpReturnedString As String, ByVal nSize As Integer, _
-        ByVal lpFileName As String) As Integer
-
-    Private Declare Function GetPrivateProfileString Lib "kernel32" _
-        Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, _
-        ByVal lpKeyName As String, ByVal lpDefault As String, _
-        ByVal lpReturnedString As String, ByVal nSize As Integer, _
-        ByVal lpFileName As String) As Integer
-
-    ''' <summary>
-    ''' This overload takes the key as an Integer so that 0 can be passed as a null pointer. The
-    ''' Win32 API treats a null key as a request for every key in the section.
-    ''' </summary>
-    Private Declare Function GetPrivateProfileString Lib "kernel32" _
-        Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, _
-        ByVal lpKeyName As Integer, ByVal lpDefault As String, _
-        ByVal lpReturnedString As String, ByVal nSize As Integer, _
-        ByVal lpFileName As String) As Integer
-
-    Private Declare Function WritePrivateProfileString Lib "kernel32" _
-        Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, _
-        ByVal lpKeyName As String, ByVal lpString As String, _
-        ByVal lpFileName As String) As Integer
-
-    ''' <summary>
-    ''' The Integer value overload lets 0 be passed as a null string. Win32 deletes the key when the
-    ''' value is null.
-    ''' </summary>
-    Private Declare Function WritePrivateProfileString Lib "kernel32" _
-        Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, _
-        ByVal lpKeyName As String, ByVal lpString As Integer, _
-        ByVal lpFileName As String) As Integer
-
-    ''' <summary>
-    ''' With both key and value passed as 0 (null), Win32 removes the whole section.
-    ''' </summary>
-    Private Declare Function WritePrivateProfileString Lib "kernel32" _
-        Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, _
-         ByVal lpKeyName As Integer, ByVal lpString As Integer, _
-         ByVal lpFileName As String) As Integer
-
-    Private Declare Function GetPrivateProfileSectionNames Lib "kernel32" _
-        Alias "GetPrivateProfileSectionNamesA" (ByVal lpszReturnBuffer As String, _
-        ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+Public Module IniTools
 
     Private sBuffer As String
 
