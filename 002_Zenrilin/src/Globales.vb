@@ -365,6 +365,52 @@ Friend Module Globales
         ''' </summary>
         CHANEL_LAST = 112
 
+        ''' <summary>
+        ''' CHANEL_CALC16 closes the list of channels a report can offer, so it is the last channel.
+        ''' The set-point and analog-event ids exist in no model of this version: they lie past
+        ''' ALL_CHANNELS, where no channel loop reaches them.
+        ''' </summary>
+        CHANEL_CALC16 = CHANEL_LAST
+        CHANEL_SET0 = 114
+        CHANEL_SET7 = 121
+        EVENT_AI0 = 122
+        EVENT_AI7 = 129
+
+    End Enum
+
+    ''' <summary>
+    ''' The channels decoded from an SMS, under the ids of ChanelId: digital inputs E0-E7,
+    ''' analog inputs A0-A3, counter totals TOTAL0-TOTAL7 and flows FLOW0-FLOW7.
+    ''' </summary>
+    Public Enum Variable
+        A0 = 0
+        A1 = 1
+        A2 = 2
+        A3 = 3
+        TOTAL0 = 4
+        TOTAL1 = 5
+        TOTAL2 = 6
+        TOTAL3 = 7
+        TOTAL4 = 8
+        TOTAL5 = 9
+        TOTAL6 = 10
+        TOTAL7 = 11
+        FLOW0 = 12
+        FLOW1 = 13
+        FLOW2 = 14
+        FLOW3 = 15
+        FLOW4 = 16
+        FLOW5 = 17
+        FLOW6 = 18
+        FLOW7 = 19
+        E0 = 21
+        E1 = 22
+        E2 = 23
+        E3 = 24
+        E4 = 25
+        E5 = 26
+        E6 = 27
+        E7 = 28
     End Enum
 
     Private Enum GsmStatusCode
@@ -406,6 +452,9 @@ Friend Module Globales
         EVENT_DO_CHANGE = 6
         EVENT_MIN = 7
         EVENT_MAX = 8
+        ' Service on and off, after EVENT_MAX so that MotivoToString keeps its order.
+        EVENT_SERVICE_ON = 9
+        EVENT_SERVICE_OFF = 10
     End Enum
 
     Public nueva_alarma As Boolean = False

@@ -143,7 +143,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Try
             base_datos.SQLconnect = New SQLiteConnection
 
-            base_datos.SQLconnect.ConnectionString = "Data Source=" & BD_Path & "\historicos.db3;"
+            base_datos.SQLconnect.ConnectionString = "Data Source=" & (BD_Path & "\historicos.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
             base_datos.SQLconnect.Open()
             base_datos.SQLcommand = base_datos.SQLconnect.CreateCommand
             ' CommandTimeout is in seconds.
@@ -291,7 +291,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Try
             base_datos.SQLconnect = New SQLiteConnection
 
-            base_datos.SQLconnect.ConnectionString = "Data Source=" & BD_Path & "\sms.db3;"
+            base_datos.SQLconnect.ConnectionString = "Data Source=" & (BD_Path & "\sms.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
             base_datos.SQLconnect.Open()
             base_datos.SQLcommand = base_datos.SQLconnect.CreateCommand
             base_datos.SQLcommand.CommandTimeout = 300
@@ -424,7 +424,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         BD = New SQLiteConnection
         ' The file is created under BDPath, while the open functions check the BD_Path setting.
         ' Both must name the same folder or the check keeps failing.
-        BD.ConnectionString = "Data Source=" & BDPath & "\historicos.db3;"
+        BD.ConnectionString = "Data Source=" & (BDPath & "\historicos.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
         BD.Open()
         Command = BD.CreateCommand
         ' N_ORDEN uses AUTOINCREMENT, so row ids are never reused after purges.
@@ -439,7 +439,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Dim Command As SQLiteCommand
 
         BD = New SQLiteConnection
-        BD.ConnectionString = "Data Source=" & BDPath & "\sms.db3;"
+        BD.ConnectionString = "Data Source=" & (BDPath & "\sms.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
         BD.Open()
         Command = BD.CreateCommand
         Command.CommandTimeout = 300
@@ -566,9 +566,9 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
             'Abrimos la BD
             base_datos.SQLconnect = New SQLiteConnection
             If historicos_o_sms = ModoBorradoRegistrosCaducados.Historicos Then
-                base_datos.SQLconnect.ConnectionString = "Data Source=" & BDPath & "\historicos.db3;"
+                base_datos.SQLconnect.ConnectionString = "Data Source=" & (BDPath & "\historicos.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
             Else
-                base_datos.SQLconnect.ConnectionString = "Data Source=" & BDPath & "\sms.db3;"
+                base_datos.SQLconnect.ConnectionString = "Data Source=" & (BDPath & "\sms.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
             End If
 
             base_datos.SQLconnect.Open()
