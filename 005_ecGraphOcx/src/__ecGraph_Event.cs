@@ -775,9 +775,9 @@ namespace ecGraphOcx
 
         public void Dispose()
         {
-            // Finalize is called directly here. SuppressFinalize then keeps the runtime from
-            // calling it a second time.
-            Finalize();
+            // Cleanup does the finalizer's work here. SuppressFinalize then keeps the runtime from
+            // doing it a second time.
+            Cleanup();
             GC.SuppressFinalize(this);
         }
     }
