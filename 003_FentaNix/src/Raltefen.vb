@@ -21,7 +21,7 @@ Imports System.Text
     '************************************************
     Const OCXVersion = "Raltefen Free SMS OCX v2.3 (c) Northwind Devices Ltd. - www.northwind-devices.example"
     '************************************************
-    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
+    Private Shared ReadOnly Sleep As Action(Of Integer) = AddressOf System.Threading.Thread.Sleep
     '************************************************
     Public Enum GsmStatusCode
         GsmInvalidPort = 0
@@ -295,7 +295,7 @@ Imports System.Text
             On Error GoTo CommError
             ' The port is reopened only if it was open before. Status, signal and data-call
             ' state are reset, because they described the old port.
-            If (Value <> Mid$(GsmCom.PortName, 4)) Then
+            If (Value <> Val(Mid$(GsmCom.PortName, 4))) Then
                 Dim PortOpen As Boolean = GsmCom.IsOpen
                 If GsmCom.IsOpen Then GsmCom.Close()
                 GsmCom.PortName = "COM" & Value
@@ -1266,7 +1266,11 @@ ChErr:
         If GsmCom.IsOpen Then GsmCom.Close()
         If LocalCom.IsOpen Then LocalCom.Close()
     End Sub
-    Private Sub Raltefen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Sub New()
+        InitializeComponent()
+        Raltefen_Load(Me, EventArgs.Empty)
+    End Sub
+    Private Sub Raltefen_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         SMSBuffer.Free = True
         DataCallBuffer.Free = True
         ' Comms start disabled, so the server thread idles until the host sets GsmCommEnabled.
@@ -1281,6 +1285,7 @@ ChErr:
         DebugTrace = False
         GsmThread = New System.Threading.Thread(AddressOf GsmServer)
         GsmThread.Priority = System.Threading.ThreadPriority.Normal
+        GsmThread.IsBackground = True
         GsmThread.Start()
     End Sub
 
