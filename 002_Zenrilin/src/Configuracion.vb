@@ -193,7 +193,7 @@ Friend Class Configuracion
         ' writes it back in 24-hour "HH:mm:ss" form.
         DTPicker.Value = DTPicker.MinDate & " " & GetSetting(MANUFACTURER, PNAME, "RP_Time", "00:00:00")
 
-        InitString.Text = GetSetting(MANUFACTURER, PNAME, "InitString", System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) + ApplicationDataPath + "\stations")
+        InitString.Text = GetSetting(MANUFACTURER, PNAME, "InitString", "")
         ' When no Localhost is stored, the default is the first address the machine's own name
         ' resolves to.
         localAddr = System.Net.Dns.Resolve(System.Environment.MachineName).AddressList(0)

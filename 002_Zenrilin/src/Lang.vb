@@ -15,8 +15,8 @@ Friend Class Lang
     Private Shared Seleccion As Short = 1
     Private Shared ReadOnly Cerrojo As New Object
 
-    Private WithEvents ComboIdioma As New ComboBox
-    Private WithEvents BotonAceptar As New Button
+    Private ComboIdioma As New ComboBox
+    Private BotonAceptar As New Button
 
     ''' <summary>
     ''' The chosen language, counted from 1 (1 is Spanish, the language of the code).
@@ -87,15 +87,12 @@ Friend Class Lang
         ComboIdioma.Items.AddRange(Nombres)
         ComboIdioma.SelectedIndex = Math.Min(Math.Max(Seleccion - 1, 0), Nombres.Length - 1)
         BotonAceptar.Text = "OK"
+        BotonAceptar.DialogResult = DialogResult.OK
         BotonAceptar.SetBounds(173, 45, 75, 23)
         Controls.AddRange(New Control() {ComboIdioma, BotonAceptar})
         AcceptButton = BotonAceptar
         ShowDialog()
         Seleccion = ComboIdioma.SelectedIndex + 1
-    End Sub
-
-    Private Sub BotonAceptar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BotonAceptar.Click
-        Hide()
     End Sub
 
 End Class
