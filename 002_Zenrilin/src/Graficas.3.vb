@@ -492,7 +492,7 @@ Partial Friend Class Graficas
         TChart1.Axes.Bottom.Labels.Font.Size = 7
         TChart1.Axes.Bottom.Labels.Angle = 60
         TChart1.Axes.Bottom.Labels.MultiLine = True
-        TChart1.Axes.Bottom.Labels.DateTimeFormat = "dd/MM/yy hh:mm:ss"
+        TChart1.Axes.Bottom.Labels.DateTimeFormat = "dd/MM/yy HH:mm:ss"
         TChart1.Axes.Bottom.Labels.OnAxis = True
 
         DataGridEscalas.ClearSelection()

@@ -38,7 +38,7 @@ Friend Class Lang
             If Textos IsNot Nothing Then Exit Sub
             Dim Tabla As New Dictionary(Of String, String())
             Nombres = New String() {"Español"}
-            Dim Fichero As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "Lang.txt")
+            Dim Fichero As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Lang).Assembly.Location), "Lang.txt")
             If IO.File.Exists(Fichero) Then
                 Dim Lineas() As String = IO.File.ReadAllLines(Fichero, System.Text.Encoding.UTF8)
                 Nombres = Lineas(0).Split(vbTab)
