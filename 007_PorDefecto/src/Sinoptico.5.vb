@@ -219,28 +219,19 @@ Partial Public Class Sinoptico
             ' answers, which leads straight to the Finally block and ends the process.
             pipeCliente = New NamedPipeClientStream(".", NOMBRE_PIPE, PipeDirection.InOut, PipeOptions.None)
             pipeCliente.Connect(5000)
-            ' ReadMode can only be set once the pipe is connected. Message mode is what makes
-            ' IsMessageComplete report message boundaries.
-            pipeCliente.ReadMode = PipeTransmissionMode.Message
+            ' The pipe is a byte stream: each message is one line of UTF-16 text ended by vbLf, so
+            ' ReadLine gives one whole message however the writes were joined or split. At the end
+            ' of the stream it gives Nothing, and the parse throws.
+            Dim lector As New IO.StreamReader(pipeCliente, Encoding.Unicode, False, TAM_BUFFER_ENTRADA)
             mensaje = ""
-            ' The loop ends only after a complete message whose type field is 1. conexion starts
-            ' at 0, so it cannot end before the first message is parsed. A message longer than
-            ' TAM_BUFFER_ENTRADA arrives over several reads, and each piece is parsed on its own
-            ' as if it were a whole message.
+            ' The loop ends only after a message whose type field is 1. conexion starts at 0, so
+            ' it cannot end before the first message is parsed.
             Do
-                Dim buffer = New Byte(TAM_BUFFER_ENTRADA - 1) {}
-                Dim longitud_mensaje As Integer = pipeCliente.Read(buffer, 0, TAM_BUFFER_ENTRADA)
-                If longitud_mensaje > 0 Then
-                    ' This decodes the whole buffer as UTF-16LE, not just longitud_mensaje bytes.
-                    ' Because the array is new on every pass, the unused tail is zero bytes, which
-                    ' become NUL characters at the end of the string, rather than leftovers from a
-                    ' longer earlier message.
-                    mensaje = Encoding.Unicode.GetString(buffer)
-                    ' conexion is passed ByRef and set to the message type here, which is how the
-                    ' loop learns that a type 1 message has arrived.
-                    parsear_mensaje_recibido(mensaje, conexion)
-                End If
-            Loop While Not pipeCliente.IsMessageComplete OrElse conexion <> 1
+                mensaje = lector.ReadLine()
+                ' conexion is passed ByRef and set to the message type here, which is how the
+                ' loop learns that a type 1 message has arrived.
+                parsear_mensaje_recibido(mensaje, conexion)
+            Loop While conexion <> 1
         Catch ex As Exception
         Finally
             ' Every exit path comes through here: a type 1 message, a connect timeout, a read

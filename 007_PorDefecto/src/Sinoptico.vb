@@ -181,16 +181,15 @@ Partial Public Class Sinoptico
     Private pipeCliente As NamedPipeClientStream
 
     ' Nombres con los nombres de los canales
-    Public nombres_canales() As String
+    Public nombres_canales(112) As String
     ''' <summary>
-    ''' Like nombres_canales and valores_canales, this array is declared without bounds. It stays
-    ''' Nothing until it is sized, and any code that reads it before then throws
-    ''' NullReferenceException.
+    ''' Like nombres_canales and valores_canales, this array holds one entry per channel id, from
+    ''' 0 to 112 (the last id, PROBE7).
     ''' </summary>
-    Private unidades_canales() As String
+    Private unidades_canales(112) As String
 
     ' Valores de los canales
-    Private valores_canales() As Double
+    Private valores_canales(112) As Double
 
     ' Nombre de la estacion en la cual tenemos el sinóptico
     Public Estacion As String
