@@ -96,10 +96,10 @@ Friend Class T_Real
 
     Private Sub IniciarConexionServidor()
         Try
-            ' Message mode makes each Write arrive as one message, so the display program reads
-            ' one "station|type|..." record per read. WaitForConnection blocks until the client
-            ' connects. Any failure is swallowed and leaves pipeServidor unconnected or Nothing.
-            Me.pipeServidor = New NamedPipeServerStream(NOMBRE_PIPE, PipeDirection.InOut, -1, PipeTransmissionMode.Message)
+            ' Byte mode: each message is one line (see EnviarMensajeCliente), which the display
+            ' program reads whole. WaitForConnection blocks until the client connects. Any failure
+            ' is swallowed and leaves pipeServidor unconnected or Nothing.
+            Me.pipeServidor = New NamedPipeServerStream(NOMBRE_PIPE, PipeDirection.InOut, -1, PipeTransmissionMode.Byte)
 
             Me.pipeServidor.WaitForConnection()
 
@@ -203,11 +203,13 @@ Friend Class T_Real
         Dim tmp As New iIniciarConexionServidor(AddressOf IniciarConexionServidor)
         ' The pipe server waits on a thread-pool thread because the real-time loop below runs on
         ' the UI thread.
-        tmp.BeginInvoke(Nothing, Nothing)
+        Dim espera_cliente As IAsyncResult = tmp.BeginInvoke(Nothing, Nothing)
 
         ' The display program is the selected list entry plus ".exe" in the per-user sinoptics
         ' folder.
         Call Process.Start((Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\sinoptics" & "\") + ListaSinopticos.SelectedItem + ".exe")
+        ' Names and units go only once, so the loop waits (10 s at most) for the program to connect.
+        espera_cliente.AsyncWaitHandle.WaitOne(10000)
 
         ' This loop runs on the UI thread. Only the DoEvents at the end lets StopBut_Click run and
         ' set StopComs.
@@ -360,7 +362,7 @@ Friend Class T_Real
 
             End If
             ' The loop also stops when the link drops. The close message is written before the
-            ' pipe is drained and disconnected, so the display program receives it.
+            ' pipe is disconnected; the display program still reads what was written.
             If StopComs Or Not CurrentCom.OnLine Then
                 StopComs = False
 
@@ -380,9 +382,7 @@ Friend Class T_Real
         If Me.pipeServidor IsNot Nothing Then
             Try
 
-                ' This blocks until the client has read everything written. If this fails, the
-                ' exception is swallowed and pipeServidor keeps its reference.
-                pipeServidor.WaitForPipeDrain()
+                ' If this fails, the exception is swallowed and pipeServidor keeps its reference.
                 pipeServidor.Disconnect()
                 Me.pipeServidor = Nothing
             Catch ex As Exception
@@ -397,8 +397,9 @@ Friend Class T_Real
         Dim longitud As Integer
 
 
-        ' The text is sent as UTF-16, so the reader must decode it as Unicode.
-        bytes = System.Text.Encoding.Unicode.GetBytes(mensaje)
+        ' The text is sent as UTF-16, so the reader must decode it as Unicode. The pipe is a byte
+        ' stream, so vbLf ends each message and the reader takes it line by line.
+        bytes = System.Text.Encoding.Unicode.GetBytes(mensaje & vbLf)
         longitud = bytes.Length
         Try
             ' If the client has not connected yet or pipeServidor is Nothing, the write throws and
