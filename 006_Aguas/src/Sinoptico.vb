@@ -94,25 +94,18 @@ Public Class Sinoptico
             pipeCliente = New NamedPipeClientStream(NOMBRE_SERVIDOR, NOMBRE_PIPE, PipeDirection.InOut, PipeOptions.None)
             ' Waits up to 5000 ms for the service, then throws TimeoutException.
             pipeCliente.Connect(5000)
-            ' ReadMode can only be set once the pipe is connected. Message mode is what makes
-            ' IsMessageComplete mark message boundaries.
-            pipeCliente.ReadMode = PipeTransmissionMode.Message
+            ' The pipe is a byte stream: each message is one line of UTF-16 text ended by vbLf, so
+            ' ReadLine gives one whole message however the writes were joined or split. At the end
+            ' of the stream it gives Nothing, and the parse throws.
+            Dim lector As New StreamReader(pipeCliente, Encoding.Unicode, False, TAM_BUFFER_ENTRADA)
 
             mensaje_recibido = ""
 
             Do
-                Dim Buffer(TAM_BUFFER_ENTRADA - 1) As Byte
-                Dim numBytesLeidos As Integer = pipeCliente.Read(Buffer, 0, TAM_BUFFER_ENTRADA)
+                mensaje_recibido = lector.ReadLine()
+                parsear_mensaje_recibido(mensaje_recibido, tipo_mensaje_recibido)
 
-                If numBytesLeidos > 0 Then
-                    ' Unicode here is UTF-16, so one 1024-byte read holds at most 512 characters.
-                    ' A longer message arrives over several reads, and each read is decoded and
-                    ' parsed on its own.
-                    mensaje_recibido = Encoding.Unicode.GetString(Buffer, 0, numBytesLeidos)
-                    parsear_mensaje_recibido(mensaje_recibido, tipo_mensaje_recibido)
-                End If
-
-            Loop Until pipeCliente.IsMessageComplete AndAlso tipo_mensaje_recibido = 1
+            Loop Until tipo_mensaje_recibido = 1
         Catch ex As Exception
         Finally
             CerrarConexionCliente()
@@ -138,9 +131,9 @@ Public Class Sinoptico
     ''' Until the INI file is read, every field is 0, so all displays show channel 0.
     ''' </summary>
     Public canales_sinopticos As canalesSinopticos
-    Public nombres_canales As String() 'El índice del array es el número de canal y el valor del array es el nombre del canal
-    Private unidades_canales As String() 'El índice del array es el número de canal y el valor del array son las unidades del canal
-    Private valores_canales As Double() ' El índice del array es el número del canal y el valor del array es el valor actual.  
+    Public nombres_canales(ChanelId.CHANEL_LAST) As String 'El índice del array es el número de canal y el valor del array es el nombre del canal
+    Private unidades_canales(ChanelId.CHANEL_LAST) As String 'El índice del array es el número de canal y el valor del array son las unidades del canal
+    Private valores_canales(ChanelId.CHANEL_LAST) As Double ' El índice del array es el número del canal y el valor del array es el valor actual.  
     Public Estacion As String
     Public configuracion_estacion_leida As Boolean
 
@@ -148,10 +141,10 @@ Public Class Sinoptico
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         cargar_nombres_canales_por_defecto()
-        Dim iniciarConexionCliente As New iIniciarConexionCliente(AddressOf IniciarConexionCliente)
+        Dim iniciarConexion As New iIniciarConexionCliente(AddressOf IniciarConexionCliente)
         ' Runs the blocking pipe loop on a thread-pool thread so that Load returns and the form
         ' can show.
-        iniciarConexionCliente.BeginInvoke(Nothing, Nothing)
+        iniciarConexion.BeginInvoke(Nothing, Nothing)
     End Sub
 
     ''' <summary>
