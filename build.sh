@@ -12,6 +12,8 @@ for p in \
   003_FentaNix/src/FentaNix.vbproj \
   stubs/IniProfile/IniProfile.vbproj \
   007_PorDefecto/src/PorDefecto.vbproj \
+  006_Aguas/src/Aguas.vbproj \
+  002_Zenrilin/src/Zenrilin.vbproj \
   ; do
   dotnet build "$p" -nologo -v q
 done
@@ -19,5 +21,5 @@ done
 xvfb-run -a mono examples/InteropExample/bin/Debug/InteropExample.exe
 if [ -f tests/Tests.vbproj ]; then
   dotnet build tests/Tests.vbproj -nologo -v q
-  xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/Tests.dll
+  xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/Tests.dll -noshadow
 fi

@@ -1,0 +1,71 @@
+Imports Xunit
+Imports Zenrilin
+
+' Job 1 (start), 2 (settings, language) and 3 (password), through the program's own code.
+Public Class StartTests
+
+    <Fact>
+    Public Sub TranslateFollowsTheChosenLanguageOnEveryThread()
+        Dim Idioma As New Lang
+        Try
+            Idioma.LangSel = 2
+            Assert.Equal("English", Idioma.GetLangName(Idioma.LangSel - 1))
+            Assert.Equal("", Idioma.GetLangName(10))
+            Assert.Equal("Stations", Idioma.Translate("Estaciones"))
+            Assert.Equal("texto que no está en la tabla", Idioma.Translate("texto que no está en la tabla"))
+            ' A background worker asks its own default instance.
+            Dim DesdeOtroHilo As String = Nothing
+            Dim Hilo As New Threading.Thread(Sub() DesdeOtroHilo = New Lang().Translate("Estaciones"))
+            Hilo.Start()
+            Hilo.Join()
+            Assert.Equal("Stations", DesdeOtroHilo)
+            Idioma.LangSel = 1
+            Assert.Equal("Estaciones", Idioma.Translate("Estaciones"))
+        Finally
+            Idioma.LangSel = 1
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DatabasesAreCreatedInTheDataFolderAndOpenedAgain()
+        Dim Carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "zenrilin-bd-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        MANUFACTURER = "ZenrilinTests" : PNAME = "Start"
+        SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
+        BDPath = Carpeta
+        crear_bd_historicos()
+        crear_bd_sms()
+        Assert.True(IO.File.Exists(IO.Path.Combine(Carpeta, "historicos.db3")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(Carpeta, "sms.db3")))
+
+        Dim Db As New bd.BaseDatos
+        Assert.True(abrir_historicos(Db, LecturaEscritura.Escritura))
+        add_historico_bd(Db, "Depósito", New Date(2026, 3, 4, 5, 6, 7), 0, 1, 12.5)
+        cerrar_base_datos_historicos(Db)
+        Db = New bd.BaseDatos
+        Assert.True(abrir_historicos(Db, LecturaEscritura.Lectura, "Depósito"))
+        Assert.Equal(12.5, CDbl(obtener_dato_BD(Db, "Dato")))
+        Assert.Equal(New Date(2026, 3, 4, 5, 6, 7), obtener_dato_BD(Db, "Fecha"))
+        cerrar_base_datos_historicos(Db)
+    End Sub
+
+    <Fact>
+    Public Sub APasswordIsSetOnlyWithTheOldOneAndThenAskedFor()
+        MANUFACTURER = "ZenrilinTests" : PNAME = "Password"
+        SaveSetting(MANUFACTURER, PNAME, "Pass", "")
+        PICON = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "phone14.ico")
+        Using Nueva As New NewPass
+            Nueva.Show()
+            Nueva.TextNueva.Text = "clave" : Nueva.TextRepetir.Text = "clave"
+            Nueva.OKBut.PerformClick()
+        End Using
+        Assert.Equal("clave", GetSetting(MANUFACTURER, PNAME, "Pass", ""))
+        Using Pregunta As New PassIntro
+            Pregunta.Show()
+            Pregunta.TextPass.Text = "clave"
+            Pregunta.OKBut.PerformClick()
+            Assert.True(Pregunta.CheckPass())
+        End Using
+    End Sub
+
+End Class
