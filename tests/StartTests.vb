@@ -50,6 +50,25 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheExpiryPurgeRemovesOnlyRecordsOlderThanTheMonthsSet()
+        BDPath = IO.Path.Combine(IO.Path.GetTempPath(), "zenrilin-bd-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(BDPath)
+        MANUFACTURER = "ZenrilinTests" : PNAME = "Expiry"
+        SaveSetting(MANUFACTURER, PNAME, "BD_Path", BDPath)
+        Dim Db As New bd.BaseDatos
+        abrir_historicos(Db, LecturaEscritura.Escritura)
+        add_historico_bd(Db, "Pozo", Today.AddMonths(-4), 0, 0, 1)
+        add_historico_bd(Db, "Pozo", Today.AddMonths(-2), 0, 0, 2)
+        cerrar_base_datos_historicos(Db)
+        BorrarRegistrosBDCaducados(ModoBorradoRegistrosCaducados.Historicos, 3)
+        Db = New bd.BaseDatos
+        Assert.True(abrir_historicos(Db, LecturaEscritura.Lectura, "Pozo"))
+        Assert.Equal(2.0, CDbl(obtener_dato_BD(Db, "Dato")))
+        Assert.False(fila_siguiente_historicos(Db))
+        cerrar_base_datos_historicos(Db)
+    End Sub
+
+    <Fact>
     Public Sub APasswordIsSetOnlyWithTheOldOneAndThenAskedFor()
         MANUFACTURER = "ZenrilinTests" : PNAME = "Password"
         SaveSetting(MANUFACTURER, PNAME, "Pass", "")
