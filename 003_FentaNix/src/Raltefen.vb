@@ -160,7 +160,7 @@ Imports System.Text
             ' "05".
             CheckSum = &H100
             For j = 2 To Len(Text)
-                CheckSum = CheckSum + Encoding.ASCII.GetBytes(Mid(Text, j, 1))(0)
+                CheckSum = CheckSum + AscW(Mid(Text, j, 1))
             Next j
             ' The caller's Text is ByRef and is replaced by the framed form. Its first
             ' character is only a placeholder: it is dropped and "#", two hex checksum digits
@@ -826,7 +826,7 @@ CommError:
                 ii = ii & AddressToNumber(Microsoft.VisualBasic.Mid$(RxBuf, (2 + (dir_tam * 2) + 6) + 1, dir_tlf + (dir_tlf Mod 2)))
                 'Datos del mensaje
                 j = (((1 + dir_tam + 3 + (dir_tlf \ 2) + (dir_tlf Mod 2) + 10) * 2) + 1)
-                tmpstr = PDUToString(Microsoft.VisualBasic.Mid$(RxBuf, CInt(j)))
+                tmpstr = Microsoft.VisualBasic.Left(PDUToString(Microsoft.VisualBasic.Mid$(RxBuf, CInt(j))), Val("&H" & Microsoft.VisualBasic.Mid$(RxBuf, CInt(j) - 2, 2)))
                 RaiseEvent RxSMSEvent(Me, New RxSMSEventEventArgs(tmpstr, ii))
             Else
                 Me.RxGsm(500)
@@ -986,7 +986,7 @@ CommError:
         ' hex digits after "#". This matches what TxFrame builds: "#83;AB" sums
         ' 65+66=131=&H83. A malformed header lands in ChErr and counts as a bad frame.
         For j = 5 To Len(Text)
-            SUM = SUM + Encoding.ASCII.GetBytes(Mid(Text, j, 1))(0)
+            SUM = SUM + AscW(Mid(Text, j, 1))
         Next j
         SUM = SUM Mod 256
         If (SUM Mod 256) = (Val("&H" + Mid$(Text, 2, 2))) Then FrameCheck = True Else FrameCheck = False
@@ -1268,6 +1268,7 @@ ChErr:
     End Sub
     Public Sub New()
         InitializeComponent()
+        GsmCom.Encoding = Encoding.GetEncoding(28591) : LocalCom.Encoding = GsmCom.Encoding
         Raltefen_Load(Me, EventArgs.Empty)
     End Sub
     Private Sub Raltefen_Load(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -1,0 +1,65 @@
+Imports System.IO
+Imports Xunit
+Imports FentaNix
+
+' Mono's WinForms is not thread-safe: controls made on two threads at once crash it in pango, so
+' the test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Raltefen against the modem and station stand-in (stubs/StationModem) on ptys that socat links as
+' COM41 (modem) and COM42 (local port) in the current folder. Mono opens them only when the test run
+' has LD_PRELOAD=stubs/StationModem/bin/Debug/libptyline.so.
+Public Class RaltefenModemTests
+    Implements IDisposable
+
+    ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "raltefen-station-" & Process.GetCurrentProcess().Id & ".dat")
+    ReadOnly Socats As New List(Of Process)
+
+    Public Sub New()
+        File.WriteAllLines(Data, {"PHONE=600111222", "AI=0,1,0,10,Nivel depósito,m,2.45", "SMS=+34600111222,#00240301103000;Depuradora;prueba"})
+        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
+        For Each Port In {"COM41 modem", "COM42 local"}
+            File.Delete(Port.Split(" "c)(0))
+            Socats.Add(Process.Start("socat", "pty,raw,echo=0,link=" & Port.Split(" "c)(0) & " EXEC:""mono " & Exe & " " & Data & " " & Port.Split(" "c)(1) & """"))
+        Next
+        Dim W = Stopwatch.StartNew()
+        While Not (File.Exists("COM41") And File.Exists("COM42")) And W.ElapsedMilliseconds < 5000 : Threading.Thread.Sleep(50) : End While
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each P In Socats : P.Kill() : P.WaitForExit() : Next
+        File.Delete("COM41") : File.Delete("COM42") : File.Delete(Data)
+    End Sub
+
+    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
+        Dim W = Stopwatch.StartNew()
+        While Not Done() And W.ElapsedMilliseconds < 30000 : Threading.Thread.Sleep(100) : End While
+    End Sub
+
+    <Fact>
+    Public Sub AReceivedSmsKeepsItsText()
+        Dim Got As String = Nothing
+        Using Modem As New Raltefen
+            AddHandler Modem.RxSMSEvent, Sub(s, e) Got = e.Texto
+            Modem.GsmCommPort = 41
+            Modem.GsmCommSettings = "9600,n,8,1"
+            Modem.GsmSMSEnabled = True
+            Modem.GsmCommEnabled = True
+            WaitFor(Function() Got IsNot Nothing)
+            Modem.GsmCommEnabled = False
+            WaitFor(Function() Modem.GsmStatus = Raltefen.GsmStatusCode.GsmNotPresent)
+        End Using
+        Assert.Equal("#00240301103000;Depuradora;prueba", Got)
+    End Sub
+
+    <Fact>
+    Public Sub ALocalFrameKeepsItsAccents()
+        Using Modem As New Raltefen
+            Modem.LocalCommPort = 42
+            Modem.LocalCommPortOpen = True
+            Assert.Equal("#DA,0,1,0,10,Nivel depósito,m", Modem.TxFrame("#25", 500, 2))
+            Modem.LocalCommPortOpen = False
+        End Using
+    End Sub
+
+End Class
