@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class Estaciones
 	Inherits System.Windows.Forms.Form
 	
-    Private Sub Estaciones_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Estaciones_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' With Resume Next, a failing translation or a tab index that doesn't exist is skipped and
         ' loading goes on with the next line.
         On Error Resume Next

@@ -36,6 +36,7 @@ Partial Friend Class Estaciones
 			ComboModelo.SelectedIndex = ComboModelo.Items.Count - 1
 			SumaNombre.Text = EstructuraEstacion.Name
 			SumaGrupo.Text = EstructuraEstacion.Group
+			new_geo_lat = "" : new_geo_lng = ""
 			
 			MinimosSuma.Checked = EstructuraEstacion.ReportsMinimumOfAdds
 			' When minimums are not reported, the other option is checked explicitly, so one of

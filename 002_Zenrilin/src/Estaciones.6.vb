@@ -216,6 +216,7 @@ Partial Friend Class Estaciones
         Num_Est = Num_Est - 1
 
         ClearForm()
+        Estacion = ""
         EditStations(False)
         MakeTree()
 
@@ -373,7 +374,7 @@ Partial Friend Class Estaciones
                 Else
                     Nemos(j).DownloadMinMax = False
                 End If
-                If GetFromINI(fich, "UPDATE_IO", fichero) = "True" Or GetFromINI(fich, "DOWNLOAD_LOG", fichero) = "" Then
+                If GetFromINI(fich, "UPDATE_IO", fichero) = "True" Or GetFromINI(fich, "UPDATE_IO", fichero) = "" Then
                     Nemos(j).UpdateIO = True
                 Else
                     Nemos(j).UpdateIO = False

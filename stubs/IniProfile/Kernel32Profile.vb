@@ -56,6 +56,8 @@ Public Module Kernel32Profile
             If Header >= 0 Then
                 Dim k As Integer = FindKey(Lines, Header, lpKeyName)
                 If k >= 0 Then Value = Lines(k).Substring(Lines(k).IndexOf("="c) + 1).Trim()
+                ' As in Windows, one pair of enclosing quotation marks is dropped from a read value.
+                If k >= 0 AndAlso Value.Length > 1 AndAlso (Value(0) = """"c OrElse Value(0) = "'"c) AndAlso Value(Value.Length - 1) = Value(0) Then Value = Value.Substring(1, Value.Length - 2)
             End If
         End SyncLock
         Return CopyOut(Value, lpReturnedString, nSize)
