@@ -341,7 +341,7 @@ Friend Class Informes
 		Else
 			' The header ends with a separator, matching the trailing separator on every data
 			' line.
-			PrintLine(64, ctemp & Lang.Translate("Estacion") & ctemp & vSeparator & ctemp & Lang.Translate("Fecha") & ctemp & vSeparator & ctemp & Lang.Translate("Canal") & ctemp & vSeparator & ctemp & Lang.Translate("Minimo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora min") & ctemp & vSeparator & ctemp & Lang.Translate("Maximo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora max") & ctemp & vSeparator & ctemp & Lang.Translate("Promedio") & ctemp & vSeparator & ctemp & Lang.Translate("Num medidas") & ctemp & vSeparator)
+			PrintLine(64, ctemp & Lang.Translate("Estacion") & ctemp & vSeparator & ctemp & Lang.Translate("Fecha") & ctemp & vSeparator & ctemp & Lang.Translate("Canal") & ctemp & vSeparator & ctemp & Lang.Translate("Minimo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora min") & ctemp & vSeparator & ctemp & Lang.Translate("Maximo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora max") & ctemp & vSeparator & ctemp & Lang.Translate("Promedio") & ctemp & vSeparator & ctemp & Lang.Translate("Num medidas") & ctemp & vSeparator & ctemp & Lang.Translate("Umbral alto") & ctemp & vSeparator & ctemp & Lang.Translate("Num sobre umbral alto") & ctemp & vSeparator & ctemp & Lang.Translate("Umbral bajo") & ctemp & vSeparator & ctemp & Lang.Translate("Num bajo umbral bajo") & ctemp & vSeparator)
 		End If
 
 
@@ -475,12 +475,13 @@ Friend Class Informes
 			sQuery = sQuery & ";"
 
 			' quitar "ifnull(NumTransAlto,0) as NumTransAlto, ifnull(NumTransBajo,0) as NumTransBajo," si no hay transiciones
-			If (Not bHayCanalesConUmbralesEspecificos3) And (Not bHayCanalesConUmbralesEspecificos4) Then
-				' With no thresholds neither LEFT JOIN is added, so the count columns they would
-				' define are stripped from the select lists.
-				sQuery = sQuery.Replace(" ifnull(NumTransAlto,0) as NumTransAlto, ifnull(NumTransBajo,0) as NumTransBajo,", "")
+			If Not bHayCanalesConUmbralesEspecificos3 Then
+				' A count column whose LEFT JOIN was not added (no threshold of that kind) is
+				' stripped from the select lists.
+				sQuery = sQuery.Replace(" ifnull(NumTransAlto,0) as NumTransAlto,", "")
 				sQuery = sQuery.Replace(" NumTransAlto,", "")
 			End If
+			If Not bHayCanalesConUmbralesEspecificos4 Then sQuery = sQuery.Replace(" ifnull(NumTransBajo,0) as NumTransBajo,", "")
 
 			'=======================================================================
 
@@ -522,6 +523,8 @@ Friend Class Informes
 					Linea = Linea & ctemp & CStr(NumMedidas) & ctemp
 					Linea = Linea & vSeparator
 					'Con ctemp & ctemp para comillas, para considerarlo cadena
+					Linea = Linea & ctemp & sFechaCanales3 & ctemp & vSeparator & ctemp & CStr(NumTransAlto) & ctemp & vSeparator
+					Linea = Linea & ctemp & sFechaCanales4 & ctemp & vSeparator & ctemp & CStr(NumTransBajo) & ctemp & vSeparator
 
 					PrintLine(64, Linea)
 
