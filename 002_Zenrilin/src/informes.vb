@@ -274,20 +274,20 @@ Friend Class Informes
 				For Each Fila In DataSet.Tables(0).Rows
 					' Rows are split into days by a change of date, so a day appears once only if
 					' rows come grouped by date. The line built here belongs to the previous day.
-					If Fila("Fecha/Hora").Date <> Fecha.Date Then
+					If Fila(Lang.Translate("Fecha/Hora")).Date <> Fecha.Date Then
 						Linea = ctemp & Estacion & ctemp & vSeparator & Fecha.ToString("dd/MM/yyyy") & vSeparator & ctemp & Minimo.ToString("0.000") & ctemp & vSeparator & ctemp & Maximo.ToString("0.000") & ctemp
 						' On the first row Fecha is still Date.MinValue and holds no data, so that
 						' line is skipped. With no rows at all nothing is printed.
 						If Not PrimeraFila Then PrintLine(64, Linea)
 						PrimeraFila = False
-						Fecha = Fila("Fecha/Hora").Date
+						Fecha = Fila(Lang.Translate("Fecha/Hora")).Date
 						' Reset so the first value of each day replaces both extremes. Rows at
 						' 10:00 = 5 and 12:00 = 3 give min 3.000 and max 5.000.
 						Minimo = Double.MaxValue
 						Maximo = Double.MinValue
 					End If
-					If Fila("Sumas") < Minimo Then Minimo = Fila("Sumas")
-					If Fila("Sumas") > Maximo Then Maximo = Fila("Sumas")
+					If Fila(Lang.Translate("Sumas")) < Minimo Then Minimo = Fila(Lang.Translate("Sumas"))
+					If Fila(Lang.Translate("Sumas")) > Maximo Then Maximo = Fila(Lang.Translate("Sumas"))
 				Next
 				' The last day has no following date change, so it is written after the loop.
 				Linea = ctemp & Estacion & ctemp & vSeparator & Fecha.ToString("dd/MM/yyyy") & vSeparator & ctemp & Minimo.ToString("0.000") & ctemp & vSeparator & ctemp & Maximo.ToString("0.000") & ctemp
