@@ -178,7 +178,9 @@ Partial Friend Class Estaciones
 
             ' Val reads only the leading number of each item's text, so an item starting "3"
             ' stores 3 and an item with no leading digits stores 0. Positions follow the list
-            ' order from index 0.
+            ' order from index 0. Slots past the lists are emptied (-1) first, as for the sums.
+            For i = 0 To 7 : Globales.Nemos(p).DefView(i) = -1 : Next
+            For i = 0 To 19 : Globales.Nemos(p).MapView(i) = -1 : Next
             j = 0
             For Each Item In CanalesSeleccionadosVista.Items
                 Globales.Nemos(p).DefView(j) = CShort(Val(Item.ToString))
