@@ -274,20 +274,20 @@ Friend Class Informes
 				For Each Fila In DataSet.Tables(0).Rows
 					' Rows are split into days by a change of date, so a day appears once only if
 					' rows come grouped by date. The line built here belongs to the previous day.
-					If Fila("Fecha/Hora").Date <> Fecha.Date Then
+					If Fila(Lang.Translate("Fecha/Hora")).Date <> Fecha.Date Then
 						Linea = ctemp & Estacion & ctemp & vSeparator & Fecha.ToString("dd/MM/yyyy") & vSeparator & ctemp & Minimo.ToString("0.000") & ctemp & vSeparator & ctemp & Maximo.ToString("0.000") & ctemp
 						' On the first row Fecha is still Date.MinValue and holds no data, so that
 						' line is skipped. With no rows at all nothing is printed.
 						If Not PrimeraFila Then PrintLine(64, Linea)
 						PrimeraFila = False
-						Fecha = Fila("Fecha/Hora").Date
+						Fecha = Fila(Lang.Translate("Fecha/Hora")).Date
 						' Reset so the first value of each day replaces both extremes. Rows at
 						' 10:00 = 5 and 12:00 = 3 give min 3.000 and max 5.000.
 						Minimo = Double.MaxValue
 						Maximo = Double.MinValue
 					End If
-					If Fila("Sumas") < Minimo Then Minimo = Fila("Sumas")
-					If Fila("Sumas") > Maximo Then Maximo = Fila("Sumas")
+					If Fila(Lang.Translate("Sumas")) < Minimo Then Minimo = Fila(Lang.Translate("Sumas"))
+					If Fila(Lang.Translate("Sumas")) > Maximo Then Maximo = Fila(Lang.Translate("Sumas"))
 				Next
 				' The last day has no following date change, so it is written after the loop.
 				Linea = ctemp & Estacion & ctemp & vSeparator & Fecha.ToString("dd/MM/yyyy") & vSeparator & ctemp & Minimo.ToString("0.000") & ctemp & vSeparator & ctemp & Maximo.ToString("0.000") & ctemp
@@ -341,7 +341,7 @@ Friend Class Informes
 		Else
 			' The header ends with a separator, matching the trailing separator on every data
 			' line.
-			PrintLine(64, ctemp & Lang.Translate("Estacion") & ctemp & vSeparator & ctemp & Lang.Translate("Fecha") & ctemp & vSeparator & ctemp & Lang.Translate("Canal") & ctemp & vSeparator & ctemp & Lang.Translate("Minimo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora min") & ctemp & vSeparator & ctemp & Lang.Translate("Maximo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora max") & ctemp & vSeparator & ctemp & Lang.Translate("Promedio") & ctemp & vSeparator & ctemp & Lang.Translate("Num medidas") & ctemp & vSeparator)
+			PrintLine(64, ctemp & Lang.Translate("Estacion") & ctemp & vSeparator & ctemp & Lang.Translate("Fecha") & ctemp & vSeparator & ctemp & Lang.Translate("Canal") & ctemp & vSeparator & ctemp & Lang.Translate("Minimo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora min") & ctemp & vSeparator & ctemp & Lang.Translate("Maximo") & ctemp & vSeparator & ctemp & Lang.Translate("Hora max") & ctemp & vSeparator & ctemp & Lang.Translate("Promedio") & ctemp & vSeparator & ctemp & Lang.Translate("Num medidas") & ctemp & vSeparator & ctemp & Lang.Translate("Umbral alto") & ctemp & vSeparator & ctemp & Lang.Translate("Num sobre umbral alto") & ctemp & vSeparator & ctemp & Lang.Translate("Umbral bajo") & ctemp & vSeparator & ctemp & Lang.Translate("Num bajo umbral bajo") & ctemp & vSeparator)
 		End If
 
 
@@ -475,12 +475,13 @@ Friend Class Informes
 			sQuery = sQuery & ";"
 
 			' quitar "ifnull(NumTransAlto,0) as NumTransAlto, ifnull(NumTransBajo,0) as NumTransBajo," si no hay transiciones
-			If (Not bHayCanalesConUmbralesEspecificos3) And (Not bHayCanalesConUmbralesEspecificos4) Then
-				' With no thresholds neither LEFT JOIN is added, so the count columns they would
-				' define are stripped from the select lists.
-				sQuery = sQuery.Replace(" ifnull(NumTransAlto,0) as NumTransAlto, ifnull(NumTransBajo,0) as NumTransBajo,", "")
+			If Not bHayCanalesConUmbralesEspecificos3 Then
+				' A count column whose LEFT JOIN was not added (no threshold of that kind) is
+				' stripped from the select lists.
+				sQuery = sQuery.Replace(" ifnull(NumTransAlto,0) as NumTransAlto,", "")
 				sQuery = sQuery.Replace(" NumTransAlto,", "")
 			End If
+			If Not bHayCanalesConUmbralesEspecificos4 Then sQuery = sQuery.Replace(" ifnull(NumTransBajo,0) as NumTransBajo,", "")
 
 			'=======================================================================
 
@@ -522,6 +523,8 @@ Friend Class Informes
 					Linea = Linea & ctemp & CStr(NumMedidas) & ctemp
 					Linea = Linea & vSeparator
 					'Con ctemp & ctemp para comillas, para considerarlo cadena
+					Linea = Linea & ctemp & sFechaCanales3 & ctemp & vSeparator & ctemp & CStr(NumTransAlto) & ctemp & vSeparator
+					Linea = Linea & ctemp & sFechaCanales4 & ctemp & vSeparator & ctemp & CStr(NumTransBajo) & ctemp & vSeparator
 
 					PrintLine(64, Linea)
 
