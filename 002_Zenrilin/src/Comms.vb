@@ -1307,6 +1307,7 @@ error_cerrar_lector:
                         NewCount = NewCount - 1
                     End If
                 Case "#19"
+                    DownloadMinMaxLog = MinMaxLogIndex
                     If MinMaxLogIndex > 0 Then
                         addToLog("Volcando en BBDD" & Str(MinMaxLogIndex - 1) & " registros")
                         SyncLock Me

@@ -63,13 +63,13 @@ Partial Friend Class Estaciones
 
     End Sub
 
-    Public Sub guardar_ultimo_historico_ini(ByRef Estacion As String, ByRef fecha As Date, ByRef Motivo As Short, ByRef Canal As Short, ByRef Dato As Double)
+    Public Shared Sub guardar_ultimo_historico_ini(ByRef Estacion As String, ByRef fecha As Date, ByRef Motivo As Short, ByRef Canal As Short, ByRef Dato As Double)
         Dim path As String = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & Estacion & ".ini"
         ' In these formats "/" and ":" take the current culture's separators.
         WriteToINI(fecha.ToString("dd/MM/yyyy"), Estacion, "LAST_HIST_DATE", path)
         WriteToINI(fecha.ToString("HH:mm:ss"), Estacion, "LAST_HIST_TIME", path)
     End Sub
-    Public Sub guardar_ultimo_min_max_ini(ByRef Estacion As String, ByRef fecha As Date, ByRef Motivo As Short, ByRef Canal As Short, ByRef Dato As Double)
+    Public Shared Sub guardar_ultimo_min_max_ini(ByRef Estacion As String, ByRef fecha As Date, ByRef Motivo As Short, ByRef Canal As Short, ByRef Dato As Double)
         Dim path As String = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & Estacion & ".ini"
         WriteToINI(fecha.ToString("dd/MM/yyyy"), Estacion, "LAST_MINMAX_DATE", path)
     End Sub

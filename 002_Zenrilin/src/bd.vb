@@ -325,8 +325,8 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
     End Function
 
     Public Sub cerrar_base_datos_historicos(ByRef base_datos As BaseDatos)
-        ' Only write-mode handles own a transaction. For read-mode handles this sub only logs and
-        ' leaves their connection and reader as they are.
+        ' Only write-mode handles own a transaction. A read-mode handle's reader and connection are
+        ' closed, so an unfinished read no longer keeps the file locked against a later commit.
         If Not (base_datos.transaccion Is Nothing) Then
             Try
                 ' The commit is where the pending inserts reach the file. It waits up to 30000 ms
@@ -344,6 +344,9 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
             Catch ex As Exception
                 addToLog(ex.ToString)
             End Try
+        ElseIf base_datos.SQLreader IsNot Nothing Then
+            base_datos.SQLreader.Close()
+            base_datos.SQLconnect.Close()
         End If
         addToLog("Base de datos de historicos cerrada")
     End Sub
