@@ -593,9 +593,7 @@ L0:
 
             bd.add_sms_bd(db1, 0, Estacion, PhoneNum, Historico.RegTime, 2, 20, SmsText)
             bd.cerrar_base_datos_sms(db1)
-            If StationMaps.Visible Then
-                Alarmas_estaciones_maps_actualizar.Enqueue(Estacion)
-            End If
+            Alarmas_estaciones_maps_actualizar.Enqueue(Estacion)
             nueva_alarma = True
         End If
     End Sub
@@ -1639,7 +1637,8 @@ error_cerrar_lector:
         cauceDatos.ReadTimeout = TimeOut * 10
 
         swScantime.Start()
-        'como el proceso de escuchar es continuo y bloqueante hay que comrpoar el tiempo y usamos DoEvents para devolver el control al cliente
+        ' Reading blocks, so the time is checked. This runs on a station's client thread, which has no window: no DoEvents
+        ' there (under Mono it takes the window thread's X events and both hang).
 
         While (swScantime.ElapsedMilliseconds < TimeOut * 10)
             If cauceDatos.CanRead And cauceDatos.DataAvailable Then
@@ -1678,7 +1677,6 @@ error_cerrar_lector:
                 End Try
             Else
                 Thread.Sleep(10)
-                Application.DoEvents()
             End If
         End While
         Return datosLeidos
