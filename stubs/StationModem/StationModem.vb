@@ -11,6 +11,7 @@
 ' HIST=yyMMddHHmmss,event(1 hex),channel(2 hex),value[,flow]  MINMAX=yyMMddHHmmss,event,channel,value
 ' ALARM=yyMMddHHmmss,event(2),channel(2),value,text,unit  SMS=sender,text
 ' Lines SMS=sender,text put into the file <data>.sms are delivered at the next AT+CMGL.
+' The data file is read again at each frame once it has changed, so values can be edited while it runs.
 Module StationModem
     ReadOnly Latin1 As Encoding = Encoding.GetEncoding(28591)
     ReadOnly Conf As New Dictionary(Of String, String)
@@ -19,10 +20,11 @@ Module StationModem
     Dim DataFile As String, InS As Stream, OutS As Stream
     Dim IsModem, Remote, Logged As Boolean
     Dim DoMask, SmsIndex, SmsRef As Integer
+    Dim Stamp As Date
 
     Function Main(ByVal Args() As String) As Integer
         DataFile = Args(0)
-        For Each L In File.ReadAllLines(DataFile) : AddLine(L) : Next
+        Load()
         DoMask = Val(G("DO", "0"))
         IsModem = Args(1) = "modem"
         If Args(1).Contains(":") Then
@@ -34,6 +36,16 @@ Module StationModem
         Run()
         Return 0
     End Function
+
+    ' (Re)reads the data file if it changed; its SMS lines go to the inbox only the first time.
+    Sub Load()
+        If File.GetLastWriteTime(DataFile) = Stamp Then Return
+        Dim First = Stamp = Nothing
+        Stamp = File.GetLastWriteTime(DataFile) : Conf.Clear() : Rows.Clear()
+        For Each L In File.ReadAllLines(DataFile)
+            If First OrElse Not L.StartsWith("SMS=") Then AddLine(L)
+        Next
+    End Sub
 
     Sub AddLine(ByVal L As String)
         Dim i = L.IndexOf("=")
@@ -203,6 +215,7 @@ Module StationModem
     ' "#" + checksum (sum of the payload bytes, two hex digits) + ";" + payload.
     Sub OnFrame(ByVal F As String)
         Dim P = Mid(F, 5), Sum = 0
+        Load()
         For Each C In P : Sum += AscW(C) : Next
         Console.Error.WriteLine("< " & F)
         If F.Length < 4 OrElse Val("&H" & Mid(F, 2, 2)) <> (Sum And 255) Then Return
