@@ -206,8 +206,8 @@ Friend Class T_Real
         Dim espera_cliente As IAsyncResult = tmp.BeginInvoke(Nothing, Nothing)
 
         ' The display program is the selected list entry plus ".exe" in the per-user sinoptics
-        ' folder.
-        Call Process.Start((Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\sinoptics" & "\") + ListaSinopticos.SelectedItem + ".exe")
+        ' folder, in the system's own separators (Mono finds the program's .config only so).
+        Call Process.Start(Replace((Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\sinoptics" & "\") + ListaSinopticos.SelectedItem + ".exe", "\", IO.Path.DirectorySeparatorChar))
         ' Names and units go only once, so the loop waits (10 s at most) for the program to connect.
         espera_cliente.AsyncWaitHandle.WaitOne(10000)
 
