@@ -382,11 +382,14 @@ Friend Class T_Real
         If Me.pipeServidor IsNot Nothing Then
             Try
 
-                ' If this fails, the exception is swallowed and pipeServidor keeps its reference.
+                ' Disconnect fails when no client connected; the pipe is closed either way, so a
+                ' display program started later does not connect to a pipe nobody serves.
                 pipeServidor.Disconnect()
-                Me.pipeServidor = Nothing
             Catch ex As Exception
 
+            Finally
+                pipeServidor.Dispose()
+                Me.pipeServidor = Nothing
             End Try
         End If
 
