@@ -226,7 +226,7 @@ L1:
 
         On Error GoTo L0
         If Microsoft.VisualBasic.Left(eventArgs.Texto, 1) = "#" Then
-            parsedevento = Val(Mid(eventArgs.Texto, 2, 2))
+            parsedevento = Val("&H" & Mid(eventArgs.Texto, 2, 2))
             If parsedevento = 0 Then
                 'evento sin cambio en E/S
                 fecha_evento = ParseSMS_00(eventArgs.Texto, "Fecha")
@@ -252,12 +252,12 @@ L1:
                 codigo_volcado = Val(Mid(eventArgs.Texto, 8, 8))
                 canal_i = Val("&H" & Mid(eventArgs.Texto, 16, 2))
                 EnvioSMS.ACKCallBack(codigo_volcado, canal_i)
-            ElseIf parsedevento = 2 Then
+            ElseIf parsedevento = 2 Or parsedevento = 255 Then
                 'análogico
-                fecha_evento = ParseSMS_01(eventArgs.Texto, "Fecha")
-                canal_i = ParseSMS_01(eventArgs.Texto, "Canal")
-                motivo_evento = ParseSMS_01(eventArgs.Texto, "Motivo")
-                texto_evento = ParseSMS_01(eventArgs.Texto, "Estacion")
+                fecha_evento = ParseSMS(eventArgs.Texto, "Fecha")
+                canal_i = ParseSMS(eventArgs.Texto, "Canal")
+                motivo_evento = ParseSMS(eventArgs.Texto, "Motivo")
+                texto_evento = ParseSMS(eventArgs.Texto, "Estacion")
                 db2 = New bd.BaseDatos
                 bd.abrir_sms(db2, Zenrilin.bd.LecturaEscritura.Escritura, "", bd.MetodoOrdenacionBD.PrimeroMasReciente, bd.ModoLecturaSMS.Todos, "", "", "", "")
                 bd.add_sms_bd(db2, 0, texto_evento, eventArgs.Addres, fecha_evento, motivo_evento, canal_i, eventArgs.Texto)

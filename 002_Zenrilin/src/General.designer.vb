@@ -471,7 +471,7 @@ Partial Class General
         Me.GridNew.ReadOnly = True
         Me.GridNew.RowHeadersVisible = False
         Me.GridNew.RowHeadersWidth = 4
-        Me.GridNew.RowTemplate.Height = 15
+        Me.GridNew.RowTemplate.Height = 18
         Me.GridNew.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.GridNew.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridNew.Size = New System.Drawing.Size(622, 260)
@@ -533,7 +533,7 @@ Partial Class General
         Me.GridOld.ReadOnly = True
         Me.GridOld.RowHeadersVisible = False
         Me.GridOld.RowHeadersWidth = 4
-        Me.GridOld.RowTemplate.Height = 15
+        Me.GridOld.RowTemplate.Height = 18
         Me.GridOld.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.GridOld.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridOld.Size = New System.Drawing.Size(622, 260)

@@ -328,7 +328,7 @@
         Me.Grid.ReadOnly = True
         Me.Grid.RowHeadersVisible = False
         Me.Grid.RowHeadersWidth = 4
-        Me.Grid.RowTemplate.Height = 15
+        Me.Grid.RowTemplate.Height = 18
         Me.Grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Grid.Size = New System.Drawing.Size(797, 584)
         Me.Grid.TabIndex = 45

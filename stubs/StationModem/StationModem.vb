@@ -169,7 +169,7 @@ Module StationModem
         SmsRef += 1
         Reply("+CMGS: " & SmsRef, "OK")
         If Num = G("PHONE") AndAlso Text.StartsWith("msgid=") Then
-            AddLine("SMS=" & G("PHONE") & ",#010000" & CLng(Val(Mid(Text, 7))).ToString("00000000") & G("ACK", "1A"))
+            AddLine("SMS=" & G("PHONE") & ",#010000" & CLng(Val(Mid(Text, 7))).ToString("00000000") & G("ACK", "65"))
         End If
     End Sub
 
