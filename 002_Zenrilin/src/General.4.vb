@@ -311,7 +311,7 @@ Partial Friend Class General
             End If
             ' El siguente registro hay que descargarlo
             FechaInicio = CDate(FechaTmp & " " & HoraTmp)
-            FechaInicio.AddMinutes(1)
+            FechaInicio = FechaInicio.AddSeconds(1)
             Call PrintDescargas(Lang.Translate("Descargando..."))
             'si la comunicación va bien, coger todos los datos
             nRegistros = Comms.ReadHistor(1, _
