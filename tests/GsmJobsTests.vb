@@ -1,0 +1,110 @@
+Imports System.IO
+Imports Xunit
+Imports Zenrilin
+
+' Jobs 7, 9 and 10 (station alarm by SMS, history download, scheduled download) through Comms and
+' the main window, against the modem and station stand-in (stubs/StationModem) on ptys that socat
+' links as COM43 (modem) and COM44 (local port). Mono opens them only with
+' LD_PRELOAD=stubs/StationModem/bin/Debug/libptyline.so.
+Public Class GsmJobsTests
+    Implements IDisposable
+
+    Const Estacion As String = "Depuradora"
+    ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "zenrilin-gsm-" & Guid.NewGuid().ToString("N"))
+    ReadOnly Socats As New List(Of Process)
+
+    ' The program's default forms of the calling thread, as its own code reaches them.
+    Private Shared ReadOnly Property F As Zenrilin.My.MyProject.MyForms
+        Get
+            Return Zenrilin.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(Carpeta, "stations"))
+        Dim Data = Path.Combine(Carpeta, "station.dat")
+        File.WriteAllLines(Data, {"PHONE=600111222", "PASSWORD=1234", "MINMAX=240229000000,2,00,1.95",
+            "HIST=240301090000,0,01,3.05", "HIST=240301100000,1,00,2.31",
+            "SMS=+34600111222,#FF240301121500,0,1,Depuradora,Nivel alto,Valor en el canal AI0 = 9.50m"})
+        File.WriteAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini"), {"[" & Estacion & "]", "TYPE=ERA-240",
+            "PHONE_NUM=""600111222""", "PASS=""1234""", "LAST_HIST_DATE=01/03/2024", "LAST_HIST_TIME=09:00:00"})
+        MANUFACTURER = "ZenrilinTests" : PNAME = "GsmJobs" : NEMOS_ALIAS = "ERA-240" : BDPath = Carpeta
+        SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
+        SaveSetting(MANUFACTURER, PNAME, "INI_Path", Path.Combine(Carpeta, "stations"))
+        F.Estaciones.LoadStations()
+        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
+        For Each Port In {"COM43 modem", "COM44 local"}
+            File.Delete(Port.Split(" "c)(0))
+            Socats.Add(Process.Start("socat", "pty,raw,echo=0,link=" & Port.Split(" "c)(0) & " EXEC:""mono " & Exe & " " & Data & " " & Port.Split(" "c)(1) & """"))
+        Next
+        WaitFor(Function() File.Exists("COM43") And File.Exists("COM44"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
+        For Each P In Socats : P.Kill() : P.WaitForExit() : Next
+        File.Delete("COM43") : File.Delete("COM44")
+    End Sub
+
+    ' Waits up to 30 s, pumping messages so that the Comms timer hands received SMS on.
+    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
+        Dim W = Stopwatch.StartNew()
+        While Not Done() And W.ElapsedMilliseconds < 30000 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : End While
+    End Sub
+
+    Private Sub ModemOn()
+        With F.Comms.Raltefen : .GsmCommPort = 43 : .GsmCommSettings = "9600,n,8,1" : .GsmCommEnabled = True : End With
+        WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmReady)
+    End Sub
+
+    ' Newest first when Reciente is False (the database's own naming).
+    Private Function Registros(ByVal Reciente As Boolean) As List(Of Date)
+        Registros = New List(Of Date)
+        Dim Db As New bd.BaseDatos
+        If bd.abrir_historicos(Db, bd.LecturaEscritura.Lectura, Estacion, If(Reciente, bd.MetodoOrdenacionBD.PrimeroMasReciente, bd.MetodoOrdenacionBD.PrimeroMasAntiguo)) Then
+            Do : Registros.Add(bd.obtener_dato_BD(Db, "Fecha")) : Loop While bd.fila_siguiente_historicos(Db)
+        End If
+        bd.cerrar_base_datos_historicos(Db)
+    End Function
+
+    <Fact>
+    Public Sub AHistoricAlarmSmsIsStoredAndDecodes()
+        nueva_alarma = False
+        F.Comms.Raltefen.GsmSMSEnabled = True
+        ModemOn()
+        WaitFor(Function() nueva_alarma)
+        Dim Db As New bd.BaseDatos
+        Assert.True(bd.abrir_sms(Db, bd.LecturaEscritura.Lectura, Estacion))
+        Dim Dato As String = bd.obtener_dato_BD(Db, "Dato")
+        bd.cerrar_base_datos_sms(Db)
+        Assert.Equal(New Date(2024, 3, 1, 12, 15, 0), CDate(ParseSMS(Dato, "Fecha")))
+        Assert.Equal("Nivel alto", CStr(ParseSMS(Dato, "TextoAlarma")))
+    End Sub
+
+    <Fact>
+    Public Sub ALocalHistoryDownloadIsStoredAfterTheLastRecordIsLookedUp()
+        F.Comms.Raltefen.LocalCommPort = 44
+        Assert.True(F.Comms.StartComs(Estacion, "NEMOS_HISTOR", True, False))
+        F.Comms.DownloadMinMaxLog(2, Nothing, Estacion, NEMOS_ALIAS, #1/2/2000#)
+        ' Histor then looks the last stored record up, reading only the first row, as here.
+        Dim Db As New bd.BaseDatos
+        Assert.True(bd.abrir_historicos(Db, bd.LecturaEscritura.Lectura, Estacion, bd.MetodoOrdenacionBD.PrimeroMasAntiguo))
+        bd.cerrar_base_datos_historicos(Db)
+        Dim Ok As Boolean
+        Assert.Equal(2L, F.Comms.ReadHistor(2, Nothing, Estacion, NEMOS_ALIAS, #2/29/2024 12:00:01 AM#, New Windows.Forms.ToolStripProgressBar, Ok))
+        F.Comms.CloseComs(True)
+        Assert.True(Ok)
+        Assert.Equal(New Date(2024, 3, 1, 10, 0, 0), Registros(False)(0))
+        Assert.Contains("LAST_HIST_TIME=10:00:00", File.ReadAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini")))
+    End Sub
+
+    <Fact>
+    Public Sub AScheduledDownloadGoesOnAfterTheLastStoredRecord()
+        ModemOn()
+        Assert.True(F.Comms.StartComs(Estacion, "NEMOS_AUTO_HISTOR", False, False))
+        F.General.NemosCall()
+        Assert.Equal({New Date(2024, 3, 1, 10, 0, 0)}, Registros(True))
+        Assert.False(CurrentCom.OnLine)
+    End Sub
+
+End Class
