@@ -87,4 +87,28 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SettingsAreSavedOnOkAndANewLanguageRetranslatesTheMainWindow()
+        MANUFACTURER = "ZenrilinTests" : PNAME = "Settings"
+        For Each Clave In {"GsmEnabled", "SMSEnabled", "GsmDebug", "TCPIPEn"} : SaveSetting(MANUFACTURER, PNAME, Clave, "0") : Next
+        SaveSetting(MANUFACTURER, PNAME, "HistorEn", "1")
+        SaveSetting(MANUFACTURER, PNAME, "Localhost", "127.0.0.1")
+        Try
+            Using Config As New Configuracion
+                Config.Show()
+                Assert.True(Config.CheckHistoricos.Checked)
+                Config.CMSText.Text = "34600000000" : Config.Puerto.Text = "5001" : Config.CheckHistoricos.Checked = False
+                Config.ComboLang.SelectedIndex = 1
+                Config.OKBut.PerformClick()
+            End Using
+            Assert.Equal("34600000000", GetSetting(MANUFACTURER, PNAME, "CMS"))
+            Assert.Equal("5001", GetSetting(MANUFACTURER, PNAME, "TCPIPPort"))
+            Assert.Equal("0", GetSetting(MANUFACTURER, PNAME, "HistorEn"))
+            Assert.Equal("2", GetSetting(MANUFACTURER, PNAME, "Idioma"))
+            Assert.Equal("Settings", Zenrilin.My.MyProject.Forms.General.Toolbar.Items(6).Text)
+        Finally
+            Zenrilin.My.MyProject.Forms.Lang.LangSel = 1
+        End Try
+    End Sub
+
 End Class

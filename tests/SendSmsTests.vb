@@ -1,0 +1,67 @@
+Imports System.IO
+Imports Xunit
+Imports Zenrilin
+
+' Job 8 (send SMS): EnvioSMS sends INFO to the station through the modem stand-in (stubs/StationModem,
+' socat link COM45); the sent report and the station's #01 ACK come back to its status label.
+Public Class SendSmsTests
+    Implements IDisposable
+
+    Const Estacion As String = "Depuradora"
+    ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "zenrilin-sms-" & Guid.NewGuid().ToString("N"))
+    ReadOnly Socat As Process
+
+    Private Shared ReadOnly Property F As Zenrilin.My.MyProject.MyForms
+        Get
+            Return Zenrilin.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(Carpeta, "stations"))
+        Dim Data = Path.Combine(Carpeta, "station.dat")
+        File.WriteAllLines(Data, {"PHONE=600111333", "PASSWORD=1234"})
+        File.WriteAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini"), {"[" & Estacion & "]", "TYPE=ERA-240",
+            "PHONE_NUM=""600111333""", "PASS=""1234"""})
+        MANUFACTURER = "ZenrilinTests" : PNAME = "SendSms" : NEMOS_ALIAS = "ERA-240" : BDPath = Carpeta
+        SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
+        SaveSetting(MANUFACTURER, PNAME, "INI_Path", Path.Combine(Carpeta, "stations"))
+        F.Estaciones.LoadStations()
+        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
+        File.Delete("COM45")
+        Socat = Process.Start("socat", "pty,raw,echo=0,link=COM45 EXEC:""mono " & Exe & " " & Data & " modem""")
+        WaitFor(Function() File.Exists("COM45"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        F.EnvioSMS.Close()
+        If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
+        Socat.Kill() : Socat.WaitForExit()
+        File.Delete("COM45")
+    End Sub
+
+    ' Waits up to 30 s, pumping messages so that the Comms and EnvioSMS timers run.
+    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
+        Dim W = Stopwatch.StartNew()
+        While Not Done() And W.ElapsedMilliseconds < 30000 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : End While
+    End Sub
+
+    <Fact>
+    Public Sub InfoReachesTheStationAndItsAckIsShown()
+        With F.Comms.Raltefen : .GsmCommPort = 45 : .GsmCommSettings = "9600,n,8,1" : .GsmSMSEnabled = True : .GsmCommEnabled = True : End With
+        WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmReady)
+        Dim Envio = F.EnvioSMS
+        Envio.Show()
+        ' The user clicks the station in the tree.
+        Dim Nodo = Envio.Tree.Nodes.Find("Root\" & Estacion, True)(0)
+        GetType(Windows.Forms.TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(Envio.Tree, {New Windows.Forms.TreeNodeMouseClickEventArgs(Nodo, Windows.Forms.MouseButtons.Left, 1, 0, 0)})
+        Envio.InfoBut.PerformClick()
+        Assert.Equal("Enviando SMS...", Envio.LabelStat.Text)
+        WaitFor(Function() Envio.LabelStat.Text = "SMS enviado con éxito")
+        Assert.Equal("SMS enviado con éxito", Envio.LabelStat.Text)
+        WaitFor(Function() Envio.LabelStat.Text.EndsWith(": Ejecutado con éxito"))
+        Assert.Equal(MakeZReadMsg(Estacion) & ": Ejecutado con éxito", Envio.LabelStat.Text)
+    End Sub
+
+End Class
