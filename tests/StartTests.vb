@@ -108,6 +108,8 @@ Public Class StartTests
             Assert.Equal("Settings", Zenrilin.My.MyProject.Forms.General.Toolbar.Items(6).Text)
         Finally
             Zenrilin.My.MyProject.Forms.Lang.LangSel = 1
+            ' The main window's timers would go on ticking in later tests.
+            Zenrilin.My.MyProject.Forms.General = Nothing
         End Try
     End Sub
 
