@@ -44,6 +44,8 @@ Public Class GsmJobsTests
         If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
         For Each P In Socats : P.Kill() : P.WaitForExit() : Next
         File.Delete("COM43") : File.Delete("COM44")
+        ' The main window (tray icon included) goes with the test, not with the test domain.
+        F.General = Nothing
     End Sub
 
     ' Waits up to 30 s, pumping messages so that the Comms timer hands received SMS on.
