@@ -44,8 +44,6 @@ Public Class GsmJobsTests
         If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
         For Each P In Socats : P.Kill() : P.WaitForExit() : Next
         File.Delete("COM43") : File.Delete("COM44")
-        ' The main window (tray icon included) goes with the test, not with the test domain.
-        F.General = Nothing
     End Sub
 
     ' Waits up to 30 s, pumping messages so that the Comms timer hands received SMS on.
@@ -104,7 +102,13 @@ Public Class GsmJobsTests
     Public Sub AScheduledDownloadGoesOnAfterTheLastStoredRecord()
         ModemOn()
         Assert.True(F.Comms.StartComs(Estacion, "NEMOS_AUTO_HISTOR", False, False))
-        F.General.NemosCall()
+        Try
+            F.General.NemosCall()
+        Finally
+            ' The main window goes with the test, and its tray icon by hand as General_FormClosed does:
+            ' Mono's NotifyIcon is not disposed with its container.
+            F.General.NotifyIcon1.Dispose() : F.General = Nothing
+        End Try
         Assert.Equal({New Date(2024, 3, 1, 10, 0, 0)}, Registros(True))
         Assert.False(CurrentCom.OnLine)
     End Sub
