@@ -32,24 +32,14 @@ Public Class GsmJobsTests
         SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
         SaveSetting(MANUFACTURER, PNAME, "INI_Path", Path.Combine(Carpeta, "stations"))
         F.Estaciones.LoadStations()
-        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
-        For Each Port In {"COM43 modem", "COM44 local"}
-            File.Delete(Port.Split(" "c)(0))
-            Socats.Add(Process.Start("socat", "pty,raw,echo=0,link=" & Port.Split(" "c)(0) & " EXEC:""mono " & Exe & " " & Data & " " & Port.Split(" "c)(1) & """"))
-        Next
-        WaitFor(Function() File.Exists("COM43") And File.Exists("COM44"))
+        Socats.Add(OnPort("COM43", Data, "modem"))
+        Socats.Add(OnPort("COM44", Data, "local"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
         For Each P In Socats : P.Kill() : P.WaitForExit() : Next
         File.Delete("COM43") : File.Delete("COM44")
-    End Sub
-
-    ' Waits up to 30 s, pumping messages so that the Comms timer hands received SMS on.
-    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
-        Dim W = Stopwatch.StartNew()
-        While Not Done() And W.ElapsedMilliseconds < 30000 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : End While
     End Sub
 
     Private Sub ModemOn()

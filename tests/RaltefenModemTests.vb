@@ -17,23 +17,13 @@ Public Class RaltefenModemTests
 
     Public Sub New()
         File.WriteAllLines(Data, {"PHONE=600111222", "AI=0,1,0,10,Nivel depósito,m,2.45", "SMS=+34600111222,#00240301103000;Depuradora;prueba"})
-        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
-        For Each Port In {"COM41 modem", "COM42 local"}
-            File.Delete(Port.Split(" "c)(0))
-            Socats.Add(Process.Start("socat", "pty,raw,echo=0,link=" & Port.Split(" "c)(0) & " EXEC:""mono " & Exe & " " & Data & " " & Port.Split(" "c)(1) & """"))
-        Next
-        Dim W = Stopwatch.StartNew()
-        While Not (File.Exists("COM41") And File.Exists("COM42")) And W.ElapsedMilliseconds < 5000 : Threading.Thread.Sleep(50) : End While
+        Socats.Add(OnPort("COM41", Data, "modem"))
+        Socats.Add(OnPort("COM42", Data, "local"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each P In Socats : P.Kill() : P.WaitForExit() : Next
         File.Delete("COM41") : File.Delete("COM42") : File.Delete(Data)
-    End Sub
-
-    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
-        Dim W = Stopwatch.StartNew()
-        While Not Done() And W.ElapsedMilliseconds < 30000 : Threading.Thread.Sleep(100) : End While
     End Sub
 
     <Fact>

@@ -17,12 +17,9 @@ Public Class RealTimeTests
         File.WriteAllText(Carpeta & "/sinoptics/Lector.exe", "#!/bin/sh" & vbLf)
         Process.Start("chmod", "+x " & Carpeta & "/sinoptics/Lector.exe").WaitForExit()
         File.WriteAllLines(Carpeta & "/station.dat", {"AI=0,1,0,10,Nivel,m,2.45", "DI=Bomba,1"})
-        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
-        File.Delete("COM43")
-        Dim Socat = Process.Start("socat", "pty,raw,echo=0,link=COM43 EXEC:""mono " & Exe & " " & Carpeta & "/station.dat local""")
+        Dim Socat = OnPort("COM43", Carpeta & "/station.dat", "local")
         Dim Lineas() As String = {}
         Try
-            While Not File.Exists("COM43") : Threading.Thread.Sleep(50) : End While
             Num_Est = 1 : Nemos(0).Initialize() : Nemos(0).Name = "Depuradora" : Nemos(0).Model = NEMOS_ALIAS
             Nemos(0).AI_Name(0) = "Nivel" : Nemos(0).AI_Unit(0) = "m" : Nemos(0).DI_Name(0) = "Bomba"
             RealTime.Initialize()

@@ -27,10 +27,7 @@ Public Class SendSmsTests
         SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
         SaveSetting(MANUFACTURER, PNAME, "INI_Path", Path.Combine(Carpeta, "stations"))
         F.Estaciones.LoadStations()
-        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
-        File.Delete("COM45")
-        Socat = Process.Start("socat", "pty,raw,echo=0,link=COM45 EXEC:""mono " & Exe & " " & Data & " modem""")
-        WaitFor(Function() File.Exists("COM45"))
+        Socat = OnPort("COM45", Data, "modem")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -41,11 +38,6 @@ Public Class SendSmsTests
     End Sub
 
     ' Waits up to 30 s, pumping messages so that the Comms and EnvioSMS timers run.
-    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
-        Dim W = Stopwatch.StartNew()
-        While Not Done() And W.ElapsedMilliseconds < 30000 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : End While
-    End Sub
-
     <Fact>
     Public Sub InfoReachesTheStationAndItsAckIsShown()
         With F.Comms.Raltefen : .GsmCommPort = 45 : .GsmCommSettings = "9600,n,8,1" : .GsmSMSEnabled = True : .GsmCommEnabled = True : End With

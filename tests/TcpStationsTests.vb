@@ -42,7 +42,6 @@ Public Class TcpStationsTests
         File.WriteAllLines(Datos, {"NAME=" & Nombre, "FEATURES=3F", "VERSION=2.10", "SERIAL=1", "VBAT=12.6", "RSSI=18",
             "AI=0,1,0,10,Nivel,m,2.45", "HIST=240301080000,1,00,2.31", "HIST=240301090000,0,00,3.05",
             "MINMAX=240229000000,2,00,1.95", "ALARM=240301101500,02,00,9.50,Nivel alto,m"})
-        Dim Exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
         Dim Puerto = GetSetting(MANUFACTURER, PNAME, "TCPIPPort")
         Using P = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ """ & Datos & """ 127.0.0.1:" & Puerto) With {.UseShellExecute = False, .RedirectStandardError = True})
             P.BeginErrorReadLine()
