@@ -23,10 +23,10 @@ Public Class GsmJobsTests
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(Carpeta, "stations"))
         Dim Data = Path.Combine(Carpeta, "station.dat")
-        File.WriteAllLines(Data, {"PHONE=600111222", "PASSWORD=1234", "MINMAX=240229000000,2,00,1.95",
+        File.WriteAllLines(Data, {"PHONE=600111222", "PASSWORD=1234", "MINMAX=240229000000,2,00,1.95", "HIST=240228120000,1,00,1.50",
             "HIST=240301090000,0,01,3.05", "HIST=240301100000,1,00,2.31",
             "SMS=+34600111222,#FF240301121500,0,1,Depuradora,Nivel alto,Valor en el canal AI0 = 9.50m"})
-        File.WriteAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini"), {"[" & Estacion & "]", "TYPE=ERA-240",
+        File.WriteAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini"), {"[" & Estacion & "]", "TYPE=ERA-240", "GROUP=Sur", "DEF_VIEW0=0",
             "PHONE_NUM=""600111222""", "PASS=""1234""", "LAST_HIST_DATE=01/03/2024", "LAST_HIST_TIME=09:00:00"})
         MANUFACTURER = "ZenrilinTests" : PNAME = "GsmJobs" : NEMOS_ALIAS = "ERA-240" : BDPath = Carpeta
         SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
@@ -72,28 +72,39 @@ Public Class GsmJobsTests
     End Sub
 
     <Fact>
-    Public Sub ALocalHistoryDownloadIsStoredAfterTheLastRecordIsLookedUp()
+    Public Sub AFirstLocalHistoryDownloadInHistoricosStoresTheWholeLog()
+        ' With min/max on and no resume point in the INI, the history older than the min/max record comes too.
+        Dim Ini = Path.Combine(Carpeta, "stations", Estacion & ".ini")
+        File.WriteAllLines(Ini, File.ReadAllLines(Ini).Where(Function(x) Not x.StartsWith("LAST_HIST")).Concat({"DOWNLOAD_MIN_MAX=True"}))
+        F.Estaciones.LoadStations()
         F.Comms.Raltefen.LocalCommPort = 44
-        Assert.True(F.Comms.StartComs(Estacion, "NEMOS_HISTOR", True, False))
-        F.Comms.DownloadMinMaxLog(2, Nothing, Estacion, NEMOS_ALIAS, #1/2/2000#)
-        ' Histor then looks the last stored record up, reading only the first row, as here.
-        Dim Db As New bd.BaseDatos
-        Assert.True(bd.abrir_historicos(Db, bd.LecturaEscritura.Lectura, Estacion, bd.MetodoOrdenacionBD.PrimeroMasAntiguo))
-        bd.cerrar_base_datos_historicos(Db)
-        Dim Ok As Boolean
-        Assert.Equal(2L, F.Comms.ReadHistor(2, Nothing, Estacion, NEMOS_ALIAS, #2/29/2024 12:00:01 AM#, New Windows.Forms.ToolStripProgressBar, Ok))
-        F.Comms.CloseComs(True)
-        Assert.True(Ok)
-        Assert.Equal(New Date(2024, 3, 1, 10, 0, 0), Registros(False)(0))
-        Assert.Contains("LAST_HIST_TIME=10:00:00", File.ReadAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini")))
+        F.Histor.Show()
+        Pulsar(F.Histor.Tree, "Sur\" & Estacion)
+        F.Histor.OptionLocal.Checked = True
+        F.Histor.StartBut.PerformClick()
+        WaitFor(Function() F.Histor.Grid.RowCount > 0)
+        F.Histor.Close()
+        Assert.Equal({#2/28/2024 12:00:00 PM#, #2/29/2024#, #3/1/2024 9:00:00 AM#, #3/1/2024 10:00:00 AM#}, Registros(True))
+        Assert.False(CurrentCom.OnLine)
+        Assert.Contains("LAST_HIST_TIME=10:00:00", File.ReadAllLines(Ini))
     End Sub
 
     <Fact>
     Public Sub AScheduledDownloadGoesOnAfterTheLastStoredRecord()
+        SaveSetting(MANUFACTURER, PNAME, "GsmEnabled", "1")
         ModemOn()
-        Assert.True(F.Comms.StartComs(Estacion, "NEMOS_AUTO_HISTOR", False, False))
+        ' Every day and a time just gone are set in Estaciones, then the download timer ticks in the same session.
+        With F.Estaciones
+            .Show()
+            Pulsar(.Tree, "Sur\" & Estacion)
+            .EditBut.PerformClick()
+            For Each Dia In {.CheckLun, .CheckMar, .CheckMie, .CheckJue, .CheckVie, .CheckSab, .CheckDom} : Dia.Checked = True : Next
+            .DTPicker.Value = .DTPicker.Value.Date + Now.AddSeconds(-5).TimeOfDay
+            .SaveBut.PerformClick()
+            .Close()
+        End With
         Try
-            F.General.NemosCall()
+            GetType(Windows.Forms.Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.General.TimerDescargas, {EventArgs.Empty})
         Finally
             ' The main window goes with the test, and its tray icon by hand as General_FormClosed does:
             ' Mono's NotifyIcon is not disposed with its container.

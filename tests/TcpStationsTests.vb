@@ -40,7 +40,7 @@ Public Class TcpStationsTests
     Private Function Llamar(ByVal Nombre As String) As Boolean
         Dim Datos = Path.Combine(Carpeta, Nombre & ".dat")
         File.WriteAllLines(Datos, {"NAME=" & Nombre, "FEATURES=3F", "VERSION=2.10", "SERIAL=1", "VBAT=12.6", "RSSI=18",
-            "AI=0,1,0,10,Nivel,m,2.45", "HIST=240301080000,1,00,2.31", "HIST=240301090000,0,00,3.05",
+            "AI=0,1,0,10,Nivel,m,2.45", "HIST=240228120000,1,00,1.50", "HIST=240301080000,1,00,2.31", "HIST=240301090000,0,00,3.05",
             "MINMAX=240229000000,2,00,1.95", "ALARM=240301101500,02,00,9.50,Nivel alto,m"})
         Dim Puerto = GetSetting(MANUFACTURER, PNAME, "TCPIPPort")
         Using P = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ """ & Datos & """ 127.0.0.1:" & Puerto) With {.UseShellExecute = False, .RedirectStandardError = True})
@@ -66,8 +66,8 @@ Public Class TcpStationsTests
         Assert.True(abrir_sms(Db, LecturaEscritura.Lectura))
         Assert.Equal("#FF240301101500,0,2,Pozo Red,Nivel alto,Valor en el canal Nivel = 9.50m", obtener_dato_BD(Db, "Dato"))
         cerrar_base_datos_sms(Db)
-        ' The min/max record first, then the history read from the day after it.
-        Assert.Equal({1.95, 2.31, 3.05}, Historicos("Pozo Red").Select(Function(x) Math.Round(x, 2)))
+        ' The first session asks the whole history, also what is older than the min/max record.
+        Assert.Equal({1.5, 1.95, 2.31, 3.05}, Historicos("Pozo Red").Select(Function(x) Math.Round(x, 2)))
         Dim Ini = File.ReadAllText(Path.Combine(Carpeta, "Pozo Red.ini"))
         Assert.Contains("LAST_HIST_DATE=01/03/2024", Ini)
         Assert.Contains("LAST_ANALOG_IN_VAL_0=2,45", Ini)

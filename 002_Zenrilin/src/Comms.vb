@@ -1517,6 +1517,7 @@ error_cerrar_lector:
         Dim LastHistorTime As String
         Dim IniFile As String
         Dim NewHistor As Date
+        Dim HistorResume As Date
         Dim Succes As Boolean
 
 
@@ -1537,17 +1538,7 @@ error_cerrar_lector:
             TextQ.Enqueue(Str(nDates) & " alarmas descargadas de " & ServName)
 
 
-            If Nemos(NemosNdx).DownloadMinMax = True Then
-                IniFile = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & ServName & ".ini"
-                LastHistorDate = GetFromINI(ServName, "LAST_MINMAX_DATE", IniFile)
-                If LastHistorDate = "" Then LastHistorDate = "01/01/2000"
-                NewHistor = LastHistorDate
-                NewHistor = NewHistor.AddDays(1)
-                TextQ.Enqueue("Descargando min/max de " & ServName)
-                nDates = DownloadMinMaxLog(3, networkstream, ServName, Nemos(NemosNdx).Model, NewHistor)
-                TextQ.Enqueue(Str(nDates) & " min/max descargados de " & ServName)
-            End If
-
+            ' The history resume point is worked out before the min/max rows are stored.
             If Nemos(NemosNdx).DownloadLog = True Then
                 IniFile = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & ServName & ".ini"
 
@@ -1569,10 +1560,24 @@ error_cerrar_lector:
                     LastHistorDate = "01/01/2000"
                     LastHistorTime = "00:00:00"
                 End If
-                NewHistor = CDate(LastHistorDate & " " & LastHistorTime)
-                NewHistor = NewHistor.AddSeconds(1)
+                HistorResume = CDate(LastHistorDate & " " & LastHistorTime)
+                HistorResume = HistorResume.AddSeconds(1)
+            End If
+
+            If Nemos(NemosNdx).DownloadMinMax = True Then
+                IniFile = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & ServName & ".ini"
+                LastHistorDate = GetFromINI(ServName, "LAST_MINMAX_DATE", IniFile)
+                If LastHistorDate = "" Then LastHistorDate = "01/01/2000"
+                NewHistor = LastHistorDate
+                NewHistor = NewHistor.AddDays(1)
+                TextQ.Enqueue("Descargando min/max de " & ServName)
+                nDates = DownloadMinMaxLog(3, networkstream, ServName, Nemos(NemosNdx).Model, NewHistor)
+                TextQ.Enqueue(Str(nDates) & " min/max descargados de " & ServName)
+            End If
+
+            If Nemos(NemosNdx).DownloadLog = True Then
                 TextQ.Enqueue("Descargando historico de " & ServName)
-                nDates = ReadHistor(3, networkstream, ServName, Nemos(NemosNdx).Model, NewHistor, New System.Windows.Forms.ToolStripProgressBar, Succes)
+                nDates = ReadHistor(3, networkstream, ServName, Nemos(NemosNdx).Model, HistorResume, New System.Windows.Forms.ToolStripProgressBar, Succes)
                 TextQ.Enqueue(Str(nDates) & " registros descargados de " & ServName)
             End If
 

@@ -75,7 +75,7 @@ Partial Friend Class Estaciones
             If CheckSab.CheckState = CheckState.Checked Then i = i + 32
             If CheckDom.CheckState = CheckState.Checked Then i = i + 64
             Globales.Nemos(p).Week = i
-            Globales.Nemos(p).DownLoadTime = DTPicker.Value
+            Globales.Nemos(p).DownLoadTime = TimeValue(DTPicker.Value.ToString("HH:mm:ss"))
             ' The first entry in the list means 1 week. With nothing selected, SelectedIndex is
             ' -1, so 0 is stored.
             Globales.Nemos(p).WeeksBetweenDownloads = ComboSemanas.SelectedIndex + 1

@@ -212,6 +212,8 @@ Partial Friend Class Estaciones
             ' and i = 0, slots 1, 2 and 3 move into 0, 1 and 2.
             Nemos(j) = Nemos(j + 1)
         Next j
+        ' The copies share their arrays, so the slot left over gets its own.
+        Nemos(Num_Est).Initialize()
 
         Num_Est = Num_Est - 1
 

@@ -723,21 +723,21 @@ Friend Module Globales
                     ParseSMS_00 = Val("&H" & Mid(SMSText, 16, 2))
                 Case "TOTAL0"
                     ' Totals 0–7 are hexadecimal in fields 7–14. For example "1F4" gives 500.
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 7))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 7))
                 Case "TOTAL1"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 8))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 8))
                 Case "TOTAL2"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 9))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 9))
                 Case "TOTAL3"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 10))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 10))
                 Case "TOTAL4"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 11))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 11))
                 Case "TOTAL5"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 12))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 12))
                 Case "TOTAL6"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 13))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 13))
                 Case "TOTAL7"
-                    ParseSMS_00 = Val("&H" & GetField2(SMSText, 14))
+                    ParseSMS_00 = CLng("&H" & GetField2(SMSText, 14))
                 Case "AN0"
                     ' Analog values are decimal in fields 2–5. Val stops at the first character
                     ' that is not numeric.

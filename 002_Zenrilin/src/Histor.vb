@@ -272,7 +272,7 @@ Partial Friend Class Histor
         Dim LastDate As String
         Dim LastTime As String
         Dim tiempo_descarga As Long
-        Dim HistorFromDate, HistorFirstDate, HistorToDate As Date
+        Dim HistorFromDate, HistorFirstDate, HistorToDate, HistorResume As Date
         ' Any error jumps to Salir, which skips CloseComs and leaves both option buttons disabled.
         On Error GoTo Salir
 
@@ -290,21 +290,8 @@ Partial Friend Class Histor
 
             StatusBar.Items(0).Text = Lang.Translate("Descargando...")
 
-            'Get minmax
             Dim NemIndex As Short = SearchNemos(CurrentCom.Estacion)
-            If Nemos(NemIndex).DownloadMinMax Then
-                Dim StationIniFile As String = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & Estacion & ".ini"
-                LastDate = GetFromINI(CurrentCom.Estacion, "LAST_MINMAX_DATE", StationIniFile)
-                ' With no saved date, min/max reading starts from the fixed date 01/01/2000.
-                If LastDate = "" Then LastDate = "01/01/2000"
-                HistorFromDate = CDate(LastDate)
-                ' Min/max logs are kept by whole day, so the download starts on the day after the
-                ' last one saved.
-                HistorFromDate = HistorFromDate.AddDays(1)
-                tiempo_descarga = Comms.DownloadMinMaxLog(Cam, Nothing, CurrentCom.Estacion, Nemos(NemIndex).Model, HistorFromDate)
-            End If
-
-            'Get historic
+            'Get historic: the resume point is worked out before the min/max rows are stored
             If Nemos(NemIndex).DownloadLog Then
                 Dim StationIniFile As String = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & CurrentCom.Estacion & ".ini"
                 'Leemos la última fecha de la bd, si no tiene fecha ponemos una falacha
@@ -328,8 +315,25 @@ Partial Friend Class Histor
 
                 ' Resume one second after the last stored record so that record is not fetched
                 ' again, e.g. "05/03/2020 14:00:00" gives a start of 14:00:01.
-                HistorFromDate = CDate(LastDate & " " & LastTime)
-                HistorFromDate = HistorFromDate.AddSeconds(1)
+                HistorResume = CDate(LastDate & " " & LastTime)
+                HistorResume = HistorResume.AddSeconds(1)
+            End If
+
+            'Get minmax
+            If Nemos(NemIndex).DownloadMinMax Then
+                Dim StationIniFile As String = GetSetting(MANUFACTURER, PNAME, "INI_Path", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations") & "\" & Estacion & ".ini"
+                LastDate = GetFromINI(CurrentCom.Estacion, "LAST_MINMAX_DATE", StationIniFile)
+                ' With no saved date, min/max reading starts from the fixed date 01/01/2000.
+                If LastDate = "" Then LastDate = "01/01/2000"
+                HistorFromDate = CDate(LastDate)
+                ' Min/max logs are kept by whole day, so the download starts on the day after the
+                ' last one saved.
+                HistorFromDate = HistorFromDate.AddDays(1)
+                tiempo_descarga = Comms.DownloadMinMaxLog(Cam, Nothing, CurrentCom.Estacion, Nemos(NemIndex).Model, HistorFromDate)
+            End If
+
+            If Nemos(NemIndex).DownloadLog Then
+                HistorFromDate = HistorResume
                 tiempo_descarga = Comms.ReadHistor(Cam, Nothing, CurrentCom.Estacion, Nemos(NemIndex).Model, HistorFromDate, Bar, ReadHistorOK, HistorFirstDate, HistorToDate)
             End If
 
