@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Steema.TeeChart.Styles
 Imports Xunit
 Imports Zenrilin
@@ -25,8 +24,7 @@ Public Class ChartsTests
         Try
             Using Ventana As New Graficas
                 Ventana.Show()
-                Dim Nodo = Ventana.Tree.Nodes.Find("Root\Norte\Pozo", True)(0)
-                GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ventana.Tree, {New TreeNodeMouseClickEventArgs(Nodo, MouseButtons.Left, 1, 0, 0)})
+                Pulsar(Ventana.Tree, "Norte\Pozo")
                 Ventana.ComboDesde.SelectedIndex = 4
                 Ventana.FromDate.Value = #3/4/2026# : Ventana.ToDate.Value = #3/4/2026#
                 Ventana.ComboCanales.SelectedIndex = 1

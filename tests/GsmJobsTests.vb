@@ -13,13 +13,6 @@ Public Class GsmJobsTests
     ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "zenrilin-gsm-" & Guid.NewGuid().ToString("N"))
     ReadOnly Socats As New List(Of Process)
 
-    ' The program's default forms of the calling thread, as its own code reaches them.
-    Private Shared ReadOnly Property F As Zenrilin.My.MyProject.MyForms
-        Get
-            Return Zenrilin.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(Carpeta, "stations"))
         Dim Data = Path.Combine(Carpeta, "station.dat")
@@ -104,11 +97,9 @@ Public Class GsmJobsTests
             .Close()
         End With
         Try
-            GetType(Windows.Forms.Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.General.TimerDescargas, {EventArgs.Empty})
+            Tick(F.General.TimerDescargas)
         Finally
-            ' The main window goes with the test, and its tray icon by hand as General_FormClosed does:
-            ' Mono's NotifyIcon is not disposed with its container.
-            F.General.NotifyIcon1.Dispose() : F.General = Nothing
+            SinVentanaPrincipal()
         End Try
         Assert.Equal({New Date(2024, 3, 1, 10, 0, 0)}, Registros(True))
         Assert.False(CurrentCom.OnLine)

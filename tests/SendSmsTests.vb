@@ -11,12 +11,6 @@ Public Class SendSmsTests
     ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "zenrilin-sms-" & Guid.NewGuid().ToString("N"))
     ReadOnly Socat As Process
 
-    Private Shared ReadOnly Property F As Zenrilin.My.MyProject.MyForms
-        Get
-            Return Zenrilin.My.MyProject.Forms
-        End Get
-    End Property
-
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(Carpeta, "stations"))
         Dim Data = Path.Combine(Carpeta, "station.dat")
@@ -45,9 +39,7 @@ Public Class SendSmsTests
         Dim Envio = F.EnvioSMS
         Envio.Show()
         ' The user clicks the station in the tree.
-        Dim Nodo = Envio.Tree.Nodes.Find("Root\" & Estacion, True)(0)
-        GetType(Windows.Forms.TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-            Invoke(Envio.Tree, {New Windows.Forms.TreeNodeMouseClickEventArgs(Nodo, Windows.Forms.MouseButtons.Left, 1, 0, 0)})
+        Pulsar(Envio.Tree, Estacion)
         Envio.InfoBut.PerformClick()
         Assert.Equal("Enviando SMS...", Envio.LabelStat.Text)
         WaitFor(Function() Envio.LabelStat.Text = "SMS enviado con éxito")

@@ -3,7 +3,8 @@ Imports System.Reflection
 
 ' The modem and station stand-in (stubs/StationModem) as the tests start it: socat links a pty as
 ' COMn in the current folder to the stand-in. Mono opens the pty only when the test run has
-' LD_PRELOAD=stubs/StationModem/bin/Debug/libptyline.so. With it, the clicks and waits the tests share.
+' LD_PRELOAD=stubs/StationModem/bin/Debug/libptyline.so. With it, the forms, clicks, ticks and waits
+' the tests share.
 Module StandIn
 
     Public ReadOnly Exe As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../stubs/StationModem/bin/Debug/StationModem.exe"))
@@ -15,9 +16,33 @@ Module StandIn
         WaitFor(Function() File.Exists(Port))
     End Function
 
+    ' The program's default forms of the calling thread, as its own code reaches them.
+    ReadOnly Property F As Zenrilin.My.MyProject.MyForms
+        Get
+            Return Zenrilin.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' The main window goes, and its tray icon by hand as General_FormClosed does: Mono's NotifyIcon
+    ' is not disposed with its container.
+    Sub SinVentanaPrincipal()
+        F.General.NotifyIcon1.Dispose() : F.General = Nothing
+    End Sub
+
     ' A click on a node of the tree, as the mouse gives it.
     Sub Pulsar(ByVal Arbol As TreeView, ByVal Ruta As String)
         GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Arbol, {New TreeNodeMouseClickEventArgs(Arbol.Nodes.Find("Root\" & Ruta, True)(0), MouseButtons.Left, 1, 0, 0)})
+    End Sub
+
+    ' A click on a row of the grid.
+    Sub Pulsar(ByVal Rejilla As DataGridView, ByVal Fila As Integer)
+        Rejilla.CurrentCell = Rejilla.Rows(Fila).Cells(0)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Rejilla, {EventArgs.Empty})
+    End Sub
+
+    ' A tick of the timer, as its clock gives it.
+    Sub Tick(ByVal Reloj As Windows.Forms.Timer)
+        GetType(Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Reloj, {EventArgs.Empty})
     End Sub
 
     ' Waits up to 30 s, pumping the window messages that the program's timers hand results on with.

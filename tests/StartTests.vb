@@ -108,9 +108,8 @@ Public Class StartTests
             Assert.Equal("Settings", Zenrilin.My.MyProject.Forms.General.Toolbar.Items(6).Text)
         Finally
             Zenrilin.My.MyProject.Forms.Lang.LangSel = 1
-            ' The main window's timers would go on ticking in later tests; its tray icon is disposed by
-            ' hand as General_FormClosed does (Mono's NotifyIcon is not disposed with its container).
-            Zenrilin.My.MyProject.Forms.General.NotifyIcon1.Dispose() : Zenrilin.My.MyProject.Forms.General = Nothing
+            ' The main window's timers would go on ticking in later tests.
+            SinVentanaPrincipal()
         End Try
     End Sub
 

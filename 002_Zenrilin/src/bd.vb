@@ -14,6 +14,14 @@ Module bd
     Private rwl_SMS As New System.Threading.ReaderWriterLock()
     Public BDPath As String
 
+    ''' <summary>
+    ''' The connection string of a database file in Carpeta, in the system's own separators: the
+    ''' native SQLite library takes no "\" for a folder.
+    ''' </summary>
+    Private Function FuenteDatos(ByVal Carpeta As String, ByVal Fichero As String) As String
+        Return "Data Source=" & (Carpeta & "\" & Fichero).Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+    End Function
+
     Public Enum LecturaEscritura
         Escritura
         Lectura
@@ -143,7 +151,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Try
             base_datos.SQLconnect = New SQLiteConnection
 
-            base_datos.SQLconnect.ConnectionString = "Data Source=" & (BD_Path & "\historicos.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+            base_datos.SQLconnect.ConnectionString = FuenteDatos(BD_Path, "historicos.db3")
             base_datos.SQLconnect.Open()
             base_datos.SQLcommand = base_datos.SQLconnect.CreateCommand
             ' CommandTimeout is in seconds.
@@ -291,7 +299,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Try
             base_datos.SQLconnect = New SQLiteConnection
 
-            base_datos.SQLconnect.ConnectionString = "Data Source=" & (BD_Path & "\sms.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+            base_datos.SQLconnect.ConnectionString = FuenteDatos(BD_Path, "sms.db3")
             base_datos.SQLconnect.Open()
             base_datos.SQLcommand = base_datos.SQLconnect.CreateCommand
             base_datos.SQLcommand.CommandTimeout = 300
@@ -427,7 +435,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         BD = New SQLiteConnection
         ' The file is created under BDPath, while the open functions check the BD_Path setting.
         ' Both must name the same folder or the check keeps failing.
-        BD.ConnectionString = "Data Source=" & (BDPath & "\historicos.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+        BD.ConnectionString = FuenteDatos(BDPath, "historicos.db3")
         BD.Open()
         Command = BD.CreateCommand
         ' N_ORDEN uses AUTOINCREMENT, so row ids are never reused after purges.
@@ -442,7 +450,7 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Dim Command As SQLiteCommand
 
         BD = New SQLiteConnection
-        BD.ConnectionString = "Data Source=" & (BDPath & "\sms.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+        BD.ConnectionString = FuenteDatos(BDPath, "sms.db3")
         BD.Open()
         Command = BD.CreateCommand
         Command.CommandTimeout = 300
@@ -569,9 +577,9 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
             'Abrimos la BD
             base_datos.SQLconnect = New SQLiteConnection
             If historicos_o_sms = ModoBorradoRegistrosCaducados.Historicos Then
-                base_datos.SQLconnect.ConnectionString = "Data Source=" & (BDPath & "\historicos.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+                base_datos.SQLconnect.ConnectionString = FuenteDatos(BDPath, "historicos.db3")
             Else
-                base_datos.SQLconnect.ConnectionString = "Data Source=" & (BDPath & "\sms.db3").Replace("\"c, IO.Path.DirectorySeparatorChar) & ";"
+                base_datos.SQLconnect.ConnectionString = FuenteDatos(BDPath, "sms.db3")
             End If
 
             base_datos.SQLconnect.Open()
