@@ -62,6 +62,13 @@ Public Class GsmJobsTests
         bd.cerrar_base_datos_sms(Db)
         Assert.Equal(New Date(2024, 3, 1, 12, 15, 0), CDate(ParseSMS(Dato, "Fecha")))
         Assert.Equal("Nivel alto", CStr(ParseSMS(Dato, "TextoAlarma")))
+        ' A #00 D4 alarm (code 10) is a new alarm too; codes 2 and 3 are D0's alarm and its restore.
+        nueva_alarma = False
+        Dim Estado = "#0024030112300005" & String.Concat(Enumerable.Repeat(";0", 13)) & ";" & Estacion & ";"
+        File.WriteAllLines(Path.Combine(Carpeta, "station.dat.sms"), {"SMS=+34600111222," & Estado & "000000A1"})
+        WaitFor(Function() nueva_alarma)
+        Assert.True(nueva_alarma)
+        Assert.Equal({"D0", "Restaurado D0"}, {"00000021", "00000031"}.Select(Function(x) CStr(ParseSMS(Estado & x, "TextoAlarma"))))
     End Sub
 
     <Fact>
@@ -74,12 +81,52 @@ Public Class GsmJobsTests
         F.Histor.Show()
         Pulsar(F.Histor.Tree, "Sur\" & Estacion)
         F.Histor.OptionLocal.Checked = True
-        F.Histor.StartBut.PerformClick()
+        ' Closing during the download and answering No keeps the window.
+        Using Cerrar As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+            AddHandler Cerrar.Tick, Sub()
+                                        If Not CurrentCom.OnLine Then Return
+                                        Cerrar.Stop()
+                                        Responder(DialogResult.No, AddressOf F.Histor.Close)
+                                    End Sub
+            F.Histor.StartBut.PerformClick()
+        End Using
         WaitFor(Function() F.Histor.Grid.RowCount > 0)
+        Assert.True(F.Histor.Visible)
+        ' A range without records disables Exportar again.
+        F.Histor.FromDate.Value = #1/1/2020# : F.Histor.ToDate.Value = #1/2/2020#
+        Responder(DialogResult.OK, Sub()
+                                       F.Histor.MostrarBut.PerformClick()
+                                       WaitFor(Function() F.Histor.Grid.RowCount = 0)
+                                   End Sub)
+        Assert.False(F.Histor.ExportBut.Enabled)
         F.Histor.Close()
         Assert.Equal({#2/28/2024 12:00:00 PM#, #2/29/2024#, #3/1/2024 9:00:00 AM#, #3/1/2024 10:00:00 AM#}, Registros(True))
         Assert.False(CurrentCom.OnLine)
         Assert.Contains("LAST_HIST_TIME=10:00:00", File.ReadAllLines(Ini))
+    End Sub
+
+    <Fact>
+    Public Sub AFirstGenerationDownloadShowsItsOwnRangeAndAMinMaxOnlyOneClosesTheLink()
+        TCR120_ALIAS = "ERA-230"
+        File.WriteAllLines(Path.Combine(Carpeta, "stations", "Pozo.ini"), {"[Pozo]", "TYPE=ERA-230", "GROUP=Sur", "UPDATE_IO=False"})
+        File.WriteAllLines(Path.Combine(Carpeta, "stations", "Balsa.ini"), {"[Balsa]", "TYPE=ERA-240", "GROUP=Sur", "UPDATE_IO=False", "DOWNLOAD_LOG=False", "DOWNLOAD_MIN_MAX=True"})
+        F.Estaciones.LoadStations()
+        F.Comms.Raltefen.LocalCommPort = 44
+        Dim Ventana = F.Histor
+        Ventana.Show()
+        ' An empty range shown after a download asks OK.
+        Responder(DialogResult.OK, Sub()
+                                       Ventana.OptionLocal.Checked = True
+                                       Pulsar(Ventana.Tree, "Sur\Balsa")
+                                       Ventana.StartBut.PerformClick()
+                                       Assert.False(CurrentCom.OnLine)
+                                       Assert.StartsWith("Descarga finalizada con éxito", Ventana.StatusBar.Items(0).Text)
+                                       Pulsar(Ventana.Tree, "Sur\Pozo")
+                                       Ventana.StartBut.PerformClick()
+                                       Assert.Equal({#2/28/2024 12:00:00 PM#, #3/1/2024 10:00:00 AM#}, {Ventana.FromDate.Value.Date + Ventana.FromTime.Value.TimeOfDay, Ventana.ToDate.Value.Date + Ventana.ToTime.Value.TimeOfDay})
+                                       WaitFor(Function() Ventana.Grid.RowCount > 0)
+                                   End Sub)
+        Ventana.Close()
     End Sub
 
     <Fact>

@@ -15,7 +15,7 @@ Public Class SendSmsTests
         Directory.CreateDirectory(Path.Combine(Carpeta, "stations"))
         Dim Data = Path.Combine(Carpeta, "station.dat")
         File.WriteAllLines(Data, {"PHONE=600111333", "PASSWORD=1234"})
-        File.WriteAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini"), {"[" & Estacion & "]", "TYPE=ERA-240",
+        File.WriteAllLines(Path.Combine(Carpeta, "stations", Estacion & ".ini"), {"[" & Estacion & "]", "TYPE=ERA-240", "GROUP=Sur",
             "PHONE_NUM=""600111333""", "PASS=""1234"""})
         MANUFACTURER = "ZenrilinTests" : PNAME = "SendSms" : NEMOS_ALIAS = "ERA-240" : BDPath = Carpeta
         SaveSetting(MANUFACTURER, PNAME, "BD_Path", Carpeta)
@@ -38,8 +38,13 @@ Public Class SendSmsTests
         WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmReady)
         Dim Envio = F.EnvioSMS
         Envio.Show()
+        ' A group selected, a send asks for the station; an unconfigured button sends nothing.
+        Pulsar(Envio.Tree, "Sur")
+        Responder(DialogResult.OK, AddressOf Envio.InfoBut.PerformClick)
         ' The user clicks the station in the tree.
-        Pulsar(Envio.Tree, Estacion)
+        Pulsar(Envio.Tree, "Sur\" & Estacion)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Envio._SMSBut_0, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Assert.Equal("Preparado", Envio.LabelStat.Text)
         Envio.InfoBut.PerformClick()
         Assert.Equal("Enviando SMS...", Envio.LabelStat.Text)
         WaitFor(Function() Envio.LabelStat.Text = "SMS enviado con éxito")

@@ -45,6 +45,27 @@ Module StandIn
         GetType(Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Reloj, {EventArgs.Empty})
     End Sub
 
+    ' Answers the modal windows that Accion opens (message boxes, dialogs) with Resultado.
+    Sub Responder(ByVal Resultado As DialogResult, ByVal Accion As Action)
+        Using Reloj As New Windows.Forms.Timer With {.Interval = 200, .Enabled = True}
+            AddHandler Reloj.Tick, Sub() Array.ForEach(Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToArray(), Sub(x) x.DialogResult = Resultado)
+            Accion()
+        End Using
+    End Sub
+
+    ' Answers the file dialog that Accion opens with Archivo, as typing it and pressing its button do.
+    Sub Elegir(ByVal Dialogo As FileDialog, ByVal Archivo As String, ByVal Accion As Action)
+        Using Reloj As New Windows.Forms.Timer With {.Interval = 200, .Enabled = True}
+            AddHandler Reloj.Tick, Sub()
+                                       If Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal) Then Return
+                                       Reloj.Stop()
+                                       CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialogo), Control).Text = Archivo
+                                       CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialogo), Button).PerformClick()
+                                   End Sub
+            Accion()
+        End Using
+    End Sub
+
     ' Waits up to 30 s, pumping the window messages that the program's timers hand results on with.
     Sub WaitFor(ByVal Done As Func(Of Boolean))
         Dim W = Stopwatch.StartNew()

@@ -93,14 +93,29 @@ Public Class StartTests
         For Each Clave In {"GsmEnabled", "SMSEnabled", "GsmDebug", "TCPIPEn"} : SaveSetting(MANUFACTURER, PNAME, Clave, "0") : Next
         SaveSetting(MANUFACTURER, PNAME, "HistorEn", "1")
         SaveSetting(MANUFACTURER, PNAME, "Localhost", "127.0.0.1")
+        ' A new folder, with one station, for the databases and the stations.
+        Dim Nueva = IO.Path.Combine(IO.Path.GetTempPath(), "zenrilin-settings-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Nueva)
+        IO.File.WriteAllLines(IO.Path.Combine(Nueva, "Balsa.ini"), {"[Balsa]", "TYPE=ERA-240"})
         Try
             Using Config As New Configuracion
                 Config.Show()
                 Assert.True(Config.CheckHistoricos.Checked)
+                ' Remote communication's port and speed can be chosen while it is ticked.
+                Config.RemoteComEnabled.Checked = True
+                Assert.Equal({True, True}, {Config.PuertoRemota.Enabled, Config.VelocidadRemota.Enabled})
+                Config.RemoteComEnabled.Checked = False
                 Config.CMSText.Text = "34600000000" : Config.Puerto.Text = "5001" : Config.CheckHistoricos.Checked = False
+                Config.BDPathText.Text = Nueva : Config.INIConfigPathText.Text = Nueva
                 Config.ComboLang.SelectedIndex = 1
                 Config.OKBut.PerformClick()
             End Using
+            ' The stations and databases of the new folders are used at once.
+            Assert.True(SearchNemos("Balsa") >= 0)
+            Dim Db As New bd.BaseDatos
+            Assert.True(abrir_sms(Db, LecturaEscritura.Escritura))
+            cerrar_base_datos_sms(Db)
+            Assert.True(IO.File.Exists(IO.Path.Combine(Nueva, "sms.db3")))
             Assert.Equal("34600000000", GetSetting(MANUFACTURER, PNAME, "CMS"))
             Assert.Equal("5001", GetSetting(MANUFACTURER, PNAME, "TCPIPPort"))
             Assert.Equal("0", GetSetting(MANUFACTURER, PNAME, "HistorEn"))

@@ -39,7 +39,7 @@ Public Class TcpStationsTests
     ' The stand-in dials in with its data file and runs until Zenrilin closes the link.
     Private Function Llamar(ByVal Nombre As String) As Boolean
         Dim Datos = Path.Combine(Carpeta, Nombre & ".dat")
-        File.WriteAllLines(Datos, {"NAME=" & Nombre, "FEATURES=3F", "VERSION=2.10", "SERIAL=1", "VBAT=12.6", "RSSI=18",
+        File.WriteAllLines(Datos, {"NAME=" & Nombre, "FEATURES=3F", "VERSION=2.10", "SERIAL=1", "VBAT=6.1", "RSSI=18",
             "AI=0,1,0,10,Nivel,m,2.45", "HIST=240228120000,1,00,1.50", "HIST=240301080000,1,00,2.31", "HIST=240301090000,0,00,3.05",
             "MINMAX=240229000000,2,00,1.95", "ALARM=240301101500,02,00,9.50,Nivel alto,m"})
         Dim Puerto = GetSetting(MANUFACTURER, PNAME, "TCPIPPort")
@@ -63,9 +63,13 @@ Public Class TcpStationsTests
         Assert.True(Llamar("Pozo Red"))
         Assert.Equal(0, Enlace.ConnectedClients)
         Dim Db As New bd.BaseDatos
+        Dim Alarmas As New List(Of String)
         Assert.True(abrir_sms(Db, LecturaEscritura.Lectura))
-        Assert.Equal("#FF240301101500,0,2,Pozo Red,Nivel alto,Valor en el canal Nivel = 9.50m", obtener_dato_BD(Db, "Dato"))
+        Do : Alarmas.Add(obtener_dato_BD(Db, "Dato")) : Loop While fila_siguiente_sms(Db)
         cerrar_base_datos_sms(Db)
+        Assert.Contains("#FF240301101500,0,2,Pozo Red,Nivel alto,Valor en el canal Nivel = 9.50m", Alarmas)
+        ' The battery at 6.1 V is stored as a low-level alarm, as the station's own one is.
+        Assert.Equal({2, 2}, Alarmas.Select(Function(x) CInt(ParseSMS(x, "Motivo"))))
         ' The first session asks the whole history, also what is older than the min/max record.
         Assert.Equal({1.5, 1.95, 2.31, 3.05}, Historicos("Pozo Red").Select(Function(x) Math.Round(x, 2)))
         Dim Ini = File.ReadAllText(Path.Combine(Carpeta, "Pozo Red.ini"))

@@ -375,7 +375,38 @@ namespace SCOMLib
 
         public void Dispose()
         {
+            this.Cleanup();
             GC.SuppressFinalize(this);
+        }
+
+        ~_DSComEvents_EventProvider()
+        {
+            this.Cleanup();
+        }
+
+        /// <summary>
+        /// Unadvises every sink still listed and releases the connection point. A finalizer must
+        /// not throw, so failures are dropped.
+        /// </summary>
+        private void Cleanup()
+        {
+            System.Threading.Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (_DSComEvents_SinkHelper helper in this.m_aEventSinkHelpers)
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                System.Threading.Monitor.Exit(this);
+            }
         }
 
         private IConnectionPointContainer m_ConnectionPointContainer;

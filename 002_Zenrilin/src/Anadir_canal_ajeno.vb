@@ -10,7 +10,7 @@ Public Class Anadir_canal_ajeno
 
         Me.Text = Lang.Translate("Añadir canal de otra estación")
 
-        For cana As ChanelId = ChanelId.CHANEL_AI0 To ChanelId.CHANEL_NONE
+        For cana As ChanelId = ChanelId.CHANEL_AI0 To ChanelId.CHANEL_LAST
             ' Skips CHANEL_NONE and every id from 61 to 84.
             If cana <> ChanelId.CHANEL_NONE And (cana < 61 Or cana > 76) And (cana < 77 Or cana > 84) Then
                 Me.ListCanales.Items.Add(cana & " - " & ChanelIdToName("", cana))
@@ -50,7 +50,7 @@ Public Class Anadir_canal_ajeno
     Private Sub ListEstaciones_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListEstaciones.SelectedIndexChanged
         Me.ListCanales.Items.Clear()
 
-        For cana As ChanelId = ChanelId.CHANEL_AI0 To ChanelId.CHANEL_NONE
+        For cana As ChanelId = ChanelId.CHANEL_AI0 To ChanelId.CHANEL_LAST
             If cana <> ChanelId.CHANEL_NONE And (cana < 61 Or cana > 76) And (cana < 77 Or cana > 84) Then
                 Me.ListCanales.Items.Add(cana & " - " & ChanelIdToName(Me.ListEstaciones.SelectedItem.ToString, cana))
             End If

@@ -657,8 +657,8 @@ L0:
             Case 3
                 TxRxSpeed = 1000
         End Select
-        FechaInicioLeidos = DateValue("01/01/1800")
-        FechaFinLeidos = DateValue("01/01/2300")
+        FechaInicioLeidos = DateValue("01/01/2300")
+        FechaFinLeidos = DateValue("01/01/1800")
         Conta = 0
         DownloadLog1G = 0
         LogStart = 0
@@ -1401,7 +1401,7 @@ error_cerrar_lector:
                     SMSText = "#FF" _
                                 & TimeSt.ToString("yyMMddHHmmss") & "," _
                                 & "255," _
-                                & Globales.Motivo.EVENT_LO_ALARM.ToString & "," _
+                                & CInt(Globales.Motivo.EVENT_LO_ALARM) & "," _
                                 & Estacion & "," _
                                 & Lang.Translate("Bateria baja") & "," _
                                 & Lang.Translate("VBat = ") _

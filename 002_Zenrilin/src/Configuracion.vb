@@ -322,8 +322,10 @@ Friend Class Configuracion
         SaveSetting(MANUFACTURER, PNAME, "TCPIPPort", Puerto.Text)
 
         SaveSetting(MANUFACTURER, PNAME, "BD_Path", BDPathText.Text)
+        BDPath = BDPathText.Text
         SaveSetting(MANUFACTURER, PNAME, "RP_Path", RPPathText.Text)
         SaveSetting(MANUFACTURER, PNAME, "INI_Path", INIConfigPathText.Text)
+        Estaciones.LoadStations()
 
         SaveSetting(MANUFACTURER, PNAME, "InitString", InitString.Text)
 
@@ -357,9 +359,9 @@ Friend Class Configuracion
         Dim Disabled As Boolean
 
         If RemoteComEnabled.CheckState = System.Windows.Forms.CheckState.Checked Then
-            Disabled = True
-        Else
             Disabled = False
+        Else
+            Disabled = True
         End If
         PuertoRemota.Enabled = Not Disabled
         VelocidadRemota.Enabled = Not Disabled
@@ -378,9 +380,6 @@ Friend Class Configuracion
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             INIConfigPathText.Text = FolderBrowserDialog1.SelectedPath
         End If
-        ' Runs whether the folder dialog was accepted or cancelled, and before INI_Path has been
-        ' saved.
-        Estaciones.LoadStations()
     End Sub
     ''' <summary>
     '''  Changes the report path

@@ -43,7 +43,7 @@ Friend Class EnvioSMS
 
         For i = 0 To MAX_BOTONES - 1
             ' Keys run TBOT0..TBOT7 and MBOT0..MBOT7. An unconfigured button shows "?" and carries
-            ' an empty message, which a left click still passes to SendSMS.
+            ' an empty message, which a left click does not send.
             Botones(i).Titulo = GetSetting(MANUFACTURER, PNAME, "TBOT" & i, "?")
             Botones(i).Mensaje = GetSetting(MANUFACTURER, PNAME, "MBOT" & i, "")
         Next
@@ -116,7 +116,9 @@ Friend Class EnvioSMS
                 VB6NewIndex = 7
         End Select
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Left Then
-            Call SendSMS(Botones(VB6NewIndex).Mensaje, Estacion)
+            If Botones(VB6NewIndex).Mensaje <> "" Then
+                Call SendSMS(Botones(VB6NewIndex).Mensaje, Estacion)
+            End If
         Else
             BotonIndex = VB6NewIndex
         End If
@@ -233,8 +235,13 @@ Friend Class EnvioSMS
 
     Private Sub Tree_NodeClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles Tree.NodeMouseClick
         Dim Node As System.Windows.Forms.TreeNode = eventArgs.Node
-        ' Every node sets the target, including the root and group nodes.
-        Estacion = Node.Text
+        ' Only nodes whose text is a known station select it; the root and group nodes clear the
+        ' selection.
+        If SearchNemos(Node.Text) >= 0 Then
+            Estacion = Node.Text
+        Else
+            Estacion = ""
+        End If
     End Sub
 
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick

@@ -151,7 +151,7 @@ Partial Friend Class Estaciones
 
         CommonDialogOpen.Filter = Lang.Translate("Archivo de configuración de Hermes (*.hcf)|*.hcf|Todos los ficheros (*.*)|*.*")
         CommonDialogOpen.FilterIndex = 1
-        CommonDialogOpen.ShowDialog()
+        If CommonDialogOpen.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
 

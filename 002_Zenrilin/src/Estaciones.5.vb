@@ -535,6 +535,7 @@ Partial Friend Class Estaciones
         DownloadLog.CheckState = System.Windows.Forms.CheckState.Unchecked
         DownloadMinMax.CheckState = System.Windows.Forms.CheckState.Unchecked
         UpdateIO.CheckState = System.Windows.Forms.CheckState.Unchecked
+        RP_Auto.CheckState = System.Windows.Forms.CheckState.Unchecked
         CheckLun.CheckState = System.Windows.Forms.CheckState.Unchecked
         CheckMar.CheckState = System.Windows.Forms.CheckState.Unchecked
         CheckMie.CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -617,6 +618,14 @@ Partial Friend Class Estaciones
         _SND_Unit_2.Text = ""
         _SND_Name_3.Text = ""
         _SND_Unit_3.Text = ""
+        _MATH_Name_0.Text = ""
+        _MATH_Unit_0.Text = ""
+        _MATH_Name_1.Text = ""
+        _MATH_Unit_1.Text = ""
+        _MATH_Name_2.Text = ""
+        _MATH_Unit_2.Text = ""
+        _MATH_Name_3.Text = ""
+        _MATH_Unit_3.Text = ""
         ' All 32 MODBUS name and unit fields are cleared whatever the model, even though
         ' Enable_Mask does not touch them.
         _MB_Name_0.Text = ""

@@ -452,9 +452,10 @@ Friend Module Globales
         EVENT_DO_CHANGE = 6
         EVENT_MIN = 7
         EVENT_MAX = 8
-        ' Service on and off, after EVENT_MAX so that MotivoToString keeps its order.
-        EVENT_SERVICE_ON = 9
-        EVENT_SERVICE_OFF = 10
+        ' Service on and off, after EVENT_MAX so that MotivoToString keeps its order, and past
+        ' the #00 codes (0 to 27) so that no #00 alarm is taken for them.
+        EVENT_SERVICE_ON = 28
+        EVENT_SERVICE_OFF = 29
     End Enum
 
     Public nueva_alarma As Boolean = False
@@ -657,12 +658,11 @@ Friend Module Globales
                 Case "TextoAlarma"
                     Estacion = GetField2(SMSText, 15)
                     Tipo_alarma = Val("&H" & Mid(GetField2(SMSText, 16), 5, 3))
-                    ' Codes come in pairs, alarm and then restore. 1 and 3 are for D0. From 4 on,
-                    ' each pair moves to the next channel: 4/5 are D1, up to 16/17 for D7, and
-                    ' 18/19 to 24/25 are AI0 to AI3. Codes 0 and 27 give INFO and 26 gives ACK.
-                    ' Code 2 and any other code give "".
+                    ' Codes come in pairs, alarm and then restore: 2/3 are D0, 4/5 are D1, up to
+                    ' 16/17 for D7, and 18/19 to 24/25 are AI0 to AI3. Codes 0 and 27 give INFO
+                    ' and 26 gives ACK. Any other code gives "".
                     Select Case Tipo_alarma
-                        Case 1
+                        Case 2
                             ParseSMS_00 = ChanelIdToName(Estacion, ChanelId.CHANEL_D0)
                         Case 3
                             ParseSMS_00 = Lang.Translate("Restaurado") & " " & ChanelIdToName(Estacion, ChanelId.CHANEL_D0)

@@ -180,7 +180,9 @@ Partial Friend Class Graficas
             ' translation needs the same change here. Otherwise no branch matches and the previous
             ' group value stays.
             Dim str As String = ComboCanales.SelectedItem.ToString()
-            If (str = Lang.Translate("Por defecto")) Then
+            If nombre_archivo_csv <> "" Then
+                ' An imported CSV keeps the group read from it in step 1.
+            ElseIf (str = Lang.Translate("Por defecto")) Then
                 GrupoCanalesSeleccionados = 0
             ElseIf (str = Lang.Translate("Analógicos")) Then
                 GrupoCanalesSeleccionados = 1
@@ -208,15 +210,6 @@ Partial Friend Class Graficas
                 GrupoCanalesSeleccionados = 13
             End If
             If DataGridEscalas.RowCount > 0 Then
-                ' When the station differs from the one in the grid, all rows are dropped before
-                ' the save loop below. Edits made in the grid for the previous station are
-                ' therefore never written to its INI file; they are saved only when the same
-                ' station is shown again.
-                If (Estacion <> DataGridEscalas.Rows(0).Cells("Nombre_estacion").Value.ToString()) Then
-                    ' Limpiamos la tabla cuando cambiamos de estación (antes no se hacía y se repetían Canales en la tabla, aunque teóricamente no era problema)
-                    ' Hay que limpiar todo porque, a las pocas filas, de un estacion a otra se descoloca
-                    DataGridEscalas.Rows.Clear()
-                End If
                 ' Para que seleccione sólo 1 fila y cargue la escala correspondiente en cada caso. Para (problem resuelto) que no salgan todos los comboboxes números
                 DataGridEscalas.ClearSelection()
                 Dim cursor As Integer
@@ -249,6 +242,12 @@ Partial Friend Class Graficas
                         End Try
                     End If
                 Next
+                ' The rows are saved above before they are dropped for another station.
+                If (Estacion <> DataGridEscalas.Rows(0).Cells("Nombre_estacion").Value.ToString()) Then
+                    ' Limpiamos la tabla cuando cambiamos de estación (antes no se hacía y se repetían Canales en la tabla, aunque teóricamente no era problema)
+                    ' Hay que limpiar todo porque, a las pocas filas, de un estacion a otra se descoloca
+                    DataGridEscalas.Rows.Clear()
+                End If
             End If
             ' Graficar runs on the UI thread, so the wait cursor stays until it returns.
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -276,11 +275,11 @@ Partial Friend Class Graficas
             ' FilterIndex is 1-based and follows the order of the Filter string: 1 is JPEG, 2 is
             ' BMP, 3 is PDF. Reordering the filter needs these cases changed too.
             Select Case CommonDialogSave.FilterIndex
-                ' Each export doubles the current export size, e.g. 800x500 becomes 1600x1000.
+                ' Each export is twice the chart's own size, e.g. 800x500 gives 1600x1000.
                 ' JPEG quality 75 is on a 0 to 100 scale.
-                Case 1 : TChart1.Export.Image.JPEG.Height *= 2 : TChart1.Export.Image.JPEG.Width *= 2 : TChart1.Export.Image.JPEG.Quality = 75 : TChart1.Export.Image.JPEG.Save(CommonDialogSave.FileName)
-                Case 2 : TChart1.Export.Image.Bitmap.Height *= 2 : TChart1.Export.Image.Bitmap.Width *= 2 : TChart1.Export.Image.Bitmap.Save(CommonDialogSave.FileName)
-                Case 3 : TChart1.Export.Image.PDF.Height *= 2 : TChart1.Export.Image.PDF.Width *= 2 : TChart1.Export.Image.PDF.Save(CommonDialogSave.FileName)
+                Case 1 : TChart1.Export.Image.JPEG.Height = TChart1.Height * 2 : TChart1.Export.Image.JPEG.Width = TChart1.Width * 2 : TChart1.Export.Image.JPEG.Quality = 75 : TChart1.Export.Image.JPEG.Save(CommonDialogSave.FileName)
+                Case 2 : TChart1.Export.Image.Bitmap.Height = TChart1.Height * 2 : TChart1.Export.Image.Bitmap.Width = TChart1.Width * 2 : TChart1.Export.Image.Bitmap.Save(CommonDialogSave.FileName)
+                Case 3 : TChart1.Export.Image.PDF.Height = TChart1.Height * 2 : TChart1.Export.Image.PDF.Width = TChart1.Width * 2 : TChart1.Export.Image.PDF.Save(CommonDialogSave.FileName)
             End Select
         End If
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default

@@ -53,7 +53,7 @@ Partial Friend Class Graficas
 
             rowsToPlot.Add(New DataGridViewRow())
             rowsToPlot.Last.CreateCells(DataGridEscalas)
-            rowsToPlot.Last.Cells(0).Value = "Sumas"
+            rowsToPlot.Last.Cells(0).Value = Lang.Translate("Sumas")
 
             Dim config_string As String
 
@@ -512,7 +512,7 @@ Partial Friend Class Graficas
                 If DataGridEscalas.Rows(num_canal).Cells("Nombre_estacion").Value = Estacion Then
 
                     'Guardamos valores originales para poder calcular los máximos y mínimos en caso de que haya sido modificada la escala y/o el offset
-                    If DataGridEscalas.Rows(num_canal).Cells("Escala").Value <> 1 Or DataGridEscalas.Rows(num_canal).Cells("Offset").Value <> 0 Then
+                    If tbl_historico.Tables.Count > 0 And (DataGridEscalas.Rows(num_canal).Cells("Escala").Value <> 1 Or DataGridEscalas.Rows(num_canal).Cells("Offset").Value <> 0) Then
                         ' The raw column is renamed to "<Can>_original" and a computed column
                         ' takes the original name. The series keeps binding to the same name while
                         ' the raw values stay available. For example, scale "0,5" and offset "-2"
@@ -529,9 +529,11 @@ Partial Friend Class Graficas
                     tbl_historico_estacion = HistoricoToDataset(DataGridEscalas.Rows(num_canal).Cells("Nombre_estacion").Value, from_date, to_date, CShort(DataGridEscalas.Rows(num_canal).Cells("ID_canal").Value), True)
 
                     'Guardamos valores originales para poder calcular los máximos y mínimos en caso de que haya sido modificada la escala y/o el offset
-                    If DataGridEscalas.Rows(num_canal).Cells("Escala").Value <> 1 Or DataGridEscalas.Rows(num_canal).Cells("Offset").Value <> 0 Then
-                        tbl_historico_estacion.Tables(0).Columns(DataGridEscalas.Rows(num_canal).Cells("Can").Value).ColumnName = DataGridEscalas.Rows(num_canal).Cells("Can").Value + "_original"
-                        tbl_historico_estacion.Tables(0).Columns.Add(DataGridEscalas.Rows(num_canal).Cells("Can").Value, Type.GetType("System.Single"), "([" + DataGridEscalas.Rows(num_canal).Cells("Can").Value + "_original]" + " * " + DataGridEscalas.Rows(num_canal).Cells("Escala").Value.ToString.Replace(",", ".") + ") + " + DataGridEscalas.Rows(num_canal).Cells("Offset").Value.ToString.Replace(",", "."))
+                    If tbl_historico_estacion.Tables.Count > 0 And (DataGridEscalas.Rows(num_canal).Cells("Escala").Value <> 1 Or DataGridEscalas.Rows(num_canal).Cells("Offset").Value <> 0) Then
+                        ' The dataset's column is named without the "(station)" part, as DataMember reads it below.
+                        Dim columna As String = DataGridEscalas.Rows(num_canal).Cells("Can").Value.Replace("(" + DataGridEscalas.Rows(num_canal).Cells("Nombre_estacion").Value + ")", "")
+                        tbl_historico_estacion.Tables(0).Columns(columna).ColumnName = columna + "_original"
+                        tbl_historico_estacion.Tables(0).Columns.Add(columna, Type.GetType("System.Single"), "([" + columna + "_original]" + " * " + DataGridEscalas.Rows(num_canal).Cells("Escala").Value.ToString.Replace(",", ".") + ") + " + DataGridEscalas.Rows(num_canal).Cells("Offset").Value.ToString.Replace(",", "."))
                     End If
                 End If
 

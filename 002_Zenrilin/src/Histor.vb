@@ -75,7 +75,7 @@ Partial Friend Class Histor
                 Comms.AbortHistor()
                 eventArgs.Cancel = True
             Else
-                eventArgs.Cancel = False
+                eventArgs.Cancel = True
             End If
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         Else
@@ -350,7 +350,7 @@ Partial Friend Class Histor
             OptionLocal.Enabled = True
             ' tiempo_descarga holds the record count shown in the status bar; when both downloads
             ' run, it keeps only the value from ReadHistor.
-            If tiempo_descarga > 0 Then
+            If Nemos(NemIndex).DownloadLog And tiempo_descarga > 0 Then
                 ' Changing the index fires ComboDesde_SelectedIndexChanged, which resets the
                 ' pickers, so the dates must be assigned after this line.
                 ComboDesde.SelectedIndex = 4
@@ -494,6 +494,7 @@ Salir:
 
             ExportBut.Enabled = True
         Else
+            ExportBut.Enabled = False
             MsgBox(Lang.Translate("No hay ningún registro en el rango seleccionado"))
         End If
         ' The wait message is closed on both paths.

@@ -433,8 +433,6 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         Dim Command As SQLiteCommand
 
         BD = New SQLiteConnection
-        ' The file is created under BDPath, while the open functions check the BD_Path setting.
-        ' Both must name the same folder or the check keeps failing.
         BD.ConnectionString = FuenteDatos(BDPath, "historicos.db3")
         BD.Open()
         Command = BD.CreateCommand

@@ -49,6 +49,10 @@ static class Program
         fireScom();
         Check("SCOMLib: OnModem removed (twice), one sink unadvised: " + log,
             cp.Count == 4 && log == "comm file34 packet5reply connect67 ");
+        ((IDisposable)ev).Dispose();
+        log = "";
+        fireScom();
+        Check("SCOMLib: Dispose unadvises every sink: " + cp.Count + " left, calls: " + log, cp.Count == 0 && log == "");
 
         // ecGraphOcx: __ecGraph_EventProvider over the chart's __ecGraph connection point.
         var chart = new ConnectionPointContainer(typeof(__ecGraph));
