@@ -33,6 +33,7 @@ Public Class GsmJobsTests
         If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
         For Each P In Socats : P.Kill() : P.WaitForExit() : Next
         File.Delete("COM43") : File.Delete("COM44")
+        TCR120_ALIAS = Nothing
     End Sub
 
     Private Sub ModemOn()

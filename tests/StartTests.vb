@@ -102,9 +102,9 @@ Public Class StartTests
                 Config.Show()
                 Assert.True(Config.CheckHistoricos.Checked)
                 ' Remote communication's port and speed can be chosen while it is ticked.
-                Config.RemoteComEnabled.Checked = True
+                Config.RemoteComEnabled.CheckState = CheckState.Checked
                 Assert.Equal({True, True}, {Config.PuertoRemota.Enabled, Config.VelocidadRemota.Enabled})
-                Config.RemoteComEnabled.Checked = False
+                Config.RemoteComEnabled.CheckState = CheckState.Unchecked
                 Config.CMSText.Text = "34600000000" : Config.Puerto.Text = "5001" : Config.CheckHistoricos.Checked = False
                 Config.BDPathText.Text = Nueva : Config.INIConfigPathText.Text = Nueva
                 Config.ComboLang.SelectedIndex = 1

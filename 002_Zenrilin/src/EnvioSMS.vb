@@ -92,8 +92,9 @@ Friend Class EnvioSMS
     End Sub
 
     ''' <summary>
-    ''' Any mouse button fires this. A left press sends at once; any other press only records
-    ''' BotonIndex, which the Editar menu item and EditarCallBack then use.
+    ''' Any mouse button fires this. A left press sends the button's message at once, if it has
+    ''' one; any other press only records BotonIndex, which the Editar menu item and
+    ''' EditarCallBack then use.
     ''' </summary>
     Private Sub SMSBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _SMSBut_7.MouseDown, _SMSBut_6.MouseDown, _SMSBut_5.MouseDown, _SMSBut_4.MouseDown, _SMSBut_3.MouseDown, _SMSBut_2.MouseDown, _SMSBut_1.MouseDown, _SMSBut_0.MouseDown
         Dim VB6NewIndex As Short
