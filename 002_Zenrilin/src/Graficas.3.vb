@@ -530,7 +530,8 @@ Partial Friend Class Graficas
 
                     'Guardamos valores originales para poder calcular los máximos y mínimos en caso de que haya sido modificada la escala y/o el offset
                     If tbl_historico_estacion.Tables.Count > 0 And (DataGridEscalas.Rows(num_canal).Cells("Escala").Value <> 1 Or DataGridEscalas.Rows(num_canal).Cells("Offset").Value <> 0) Then
-                        ' The dataset's column is named without the "(station)" part, as DataMember reads it below.
+                        ' The dataset's column is named without the "(station)" part, as DataMember
+                        ' reads it below.
                         Dim columna As String = DataGridEscalas.Rows(num_canal).Cells("Can").Value.Replace("(" + DataGridEscalas.Rows(num_canal).Cells("Nombre_estacion").Value + ")", "")
                         tbl_historico_estacion.Tables(0).Columns(columna).ColumnName = columna + "_original"
                         tbl_historico_estacion.Tables(0).Columns.Add(columna, Type.GetType("System.Single"), "([" + columna + "_original]" + " * " + DataGridEscalas.Rows(num_canal).Cells("Escala").Value.ToString.Replace(",", ".") + ") + " + DataGridEscalas.Rows(num_canal).Cells("Offset").Value.ToString.Replace(",", "."))
