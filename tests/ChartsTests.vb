@@ -31,11 +31,6 @@ Public Class ChartsTests
         Directory.Delete(Carpeta, True)
     End Sub
 
-    Private Shared Sub Periodo(ByVal Ventana As Graficas, ByVal Dia As Date)
-        Ventana.ComboDesde.SelectedIndex = 4
-        Ventana.FromDate.Value = Dia : Ventana.ToDate.Value = Dia
-    End Sub
-
     Private Shared Function Lineas(ByVal Ventana As Graficas) As List(Of FastLine)
         Return Ventana.TChart1.Series.OfType(Of FastLine)().ToList()
     End Function

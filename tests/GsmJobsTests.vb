@@ -30,15 +30,10 @@ Public Class GsmJobsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
+        ModemOff()
         For Each P In Socats : P.Kill() : P.WaitForExit() : Next
         File.Delete("COM43") : File.Delete("COM44")
         TCR120_ALIAS = Nothing
-    End Sub
-
-    Private Sub ModemOn()
-        With F.Comms.Raltefen : .GsmCommPort = 43 : .GsmCommSettings = "9600,n,8,1" : .GsmCommEnabled = True : End With
-        WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmReady)
     End Sub
 
     ' Newest first when Reciente is False (the database's own naming).
@@ -55,7 +50,7 @@ Public Class GsmJobsTests
     Public Sub AHistoricAlarmSmsIsStoredAndDecodes()
         nueva_alarma = False
         F.Comms.Raltefen.GsmSMSEnabled = True
-        ModemOn()
+        ModemOn(43)
         WaitFor(Function() nueva_alarma)
         Dim Db As New bd.BaseDatos
         Assert.True(bd.abrir_sms(Db, bd.LecturaEscritura.Lectura, Estacion))
@@ -133,7 +128,7 @@ Public Class GsmJobsTests
     <Fact>
     Public Sub AScheduledDownloadGoesOnAfterTheLastStoredRecord()
         SaveSetting(MANUFACTURER, PNAME, "GsmEnabled", "1")
-        ModemOn()
+        ModemOn(43)
         ' Every day and a time just gone are set in Estaciones, then the download timer ticks in the same session.
         With F.Estaciones
             .Show()

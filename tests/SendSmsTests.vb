@@ -26,7 +26,7 @@ Public Class SendSmsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         F.EnvioSMS.Close()
-        If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
+        ModemOff()
         Socat.Kill() : Socat.WaitForExit()
         File.Delete("COM45")
     End Sub
@@ -34,8 +34,8 @@ Public Class SendSmsTests
     ' Waits up to 30 s, pumping messages so that the Comms and EnvioSMS timers run.
     <Fact>
     Public Sub InfoReachesTheStationAndItsAckIsShown()
-        With F.Comms.Raltefen : .GsmCommPort = 45 : .GsmCommSettings = "9600,n,8,1" : .GsmSMSEnabled = True : .GsmCommEnabled = True : End With
-        WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmReady)
+        F.Comms.Raltefen.GsmSMSEnabled = True
+        ModemOn(45)
         Dim Envio = F.EnvioSMS
         Envio.Show()
         ' A group selected, a send asks for the station; an unconfigured button sends nothing.

@@ -29,6 +29,23 @@ Module StandIn
         F.General.NotifyIcon1.Dispose() : F.General = Nothing
     End Sub
 
+    ' The modem of the program's Comms on COM<Port> of the stand-in, waited for until ready.
+    Sub ModemOn(ByVal Port As Integer)
+        With F.Comms.Raltefen : .GsmCommPort = Port : .GsmCommSettings = "9600,n,8,1" : .GsmCommEnabled = True : End With
+        WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmReady)
+    End Sub
+
+    ' The modem released, if it was on, before its link goes.
+    Sub ModemOff()
+        If F.Comms.Raltefen.GsmCommEnabled Then F.Comms.Raltefen.GsmCommEnabled = False : WaitFor(Function() F.Comms.Raltefen.GsmStatus = FentaNix.Raltefen.GsmStatusCode.GsmNotPresent)
+    End Sub
+
+    ' A period of one day in the charts window.
+    Sub Periodo(ByVal Ventana As Zenrilin.Graficas, ByVal Dia As Date)
+        Ventana.ComboDesde.SelectedIndex = 4
+        Ventana.FromDate.Value = Dia : Ventana.ToDate.Value = Dia
+    End Sub
+
     ' A click on a node of the tree, as the mouse gives it.
     Sub Pulsar(ByVal Arbol As TreeView, ByVal Ruta As String)
         GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Arbol, {New TreeNodeMouseClickEventArgs(Arbol.Nodes.Find("Root\" & Ruta, True)(0), MouseButtons.Left, 1, 0, 0)})
