@@ -70,8 +70,10 @@ Module StandIn
         End Using
     End Sub
 
-    ' Answers the file dialog that Accion opens with Archivo, as typing it and pressing its button do.
+    ' Answers the file dialog that Accion opens with Archivo, as going to its folder, typing its name and
+    ' pressing the button do (Mono's dialog otherwise starts in the folder it saved last, which may be gone).
     Sub Elegir(ByVal Dialogo As FileDialog, ByVal Archivo As String, ByVal Accion As Action)
+        Dialogo.InitialDirectory = Path.GetDirectoryName(Archivo)
         Using Reloj As New Windows.Forms.Timer With {.Interval = 200, .Enabled = True}
             AddHandler Reloj.Tick, Sub()
                                        If Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal) Then Return
