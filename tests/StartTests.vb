@@ -101,7 +101,8 @@ Public Class StartTests
             Using Config As New Configuracion
                 Config.Show()
                 Assert.True(Config.CheckHistoricos.Checked)
-                ' Remote communication's port and speed can be chosen while it is ticked.
+                ' Remote communication's port and speed can be chosen only while it is ticked.
+                Assert.Equal({False, False}, {Config.PuertoRemota.Enabled, Config.VelocidadRemota.Enabled})
                 Config.RemoteComEnabled.CheckState = CheckState.Checked
                 Assert.Equal({True, True}, {Config.PuertoRemota.Enabled, Config.VelocidadRemota.Enabled})
                 Config.RemoteComEnabled.CheckState = CheckState.Unchecked

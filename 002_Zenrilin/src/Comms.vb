@@ -1079,7 +1079,7 @@ error_cerrar_lector:
             End Select
             RelayRx = GetSetting(MANUFACTURER, PNAME, "HistorAsAlarm", "0")
             If BuffCount > 0 And (BuffCount >= 1000 Or (HistorSize = 0 And BuffCount > 0) Or DownloadError = True) Then
-                addToLog("Volcando en BBDD" & Str(BuffCount - 1) & " registros")
+                addToLog("Volcando en BBDD" & Str(BuffCount) & " registros")
                 SyncLock Me
                     Dim newdb As New bd.BaseDatos
                     bd.abrir_historicos(newdb, bd.LecturaEscritura.Escritura, "", bd.MetodoOrdenacionBD.PrimeroMasReciente, "", "00:00:00", "", "00:00:00", Nothing, "")
@@ -1307,7 +1307,7 @@ error_cerrar_lector:
                 Case "#19"
                     DownloadMinMaxLog = MinMaxLogIndex
                     If MinMaxLogIndex > 0 Then
-                        addToLog("Volcando en BBDD" & Str(MinMaxLogIndex - 1) & " registros")
+                        addToLog("Volcando en BBDD" & Str(MinMaxLogIndex) & " registros")
                         SyncLock Me
                             Dim newdb As New bd.BaseDatos
                             bd.abrir_historicos(newdb, bd.LecturaEscritura.Escritura, "", bd.MetodoOrdenacionBD.PrimeroMasReciente, "", "00:00:00", "", "00:00:00", Nothing, "")

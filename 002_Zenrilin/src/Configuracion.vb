@@ -109,8 +109,14 @@ Friend Class Configuracion
         End If
         If GetSetting(MANUFACTURER, PNAME, "GsmEnabled", "0") = "1" Then
             RemoteComEnabled.CheckState = System.Windows.Forms.CheckState.Checked
+            ' Port and speed follow the box as in RemoteComEnabled_CheckStateChanged, which does
+            ' not run when the box is left unchecked.
+            PuertoRemota.Enabled = True
+            VelocidadRemota.Enabled = True
         Else
             RemoteComEnabled.CheckState = System.Windows.Forms.CheckState.Unchecked
+            PuertoRemota.Enabled = False
+            VelocidadRemota.Enabled = False
         End If
         If GetSetting(MANUFACTURER, PNAME, "GsmDebug", "0") = "1" Then
             CheckDebug.CheckState = System.Windows.Forms.CheckState.Checked
