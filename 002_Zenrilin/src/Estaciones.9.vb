@@ -35,7 +35,7 @@ Partial Friend Class Estaciones
         For Each linea In Lineas.Split(New [Char]() {"["c})
 
             If linea.Contains("]") And Not linea.StartsWith("General") Then
-                Cad2 = VB.Left(linea, linea.LastIndexOf("]"))
+                Cad2 = VB.Left(linea, linea.IndexOf("]"))
                 nombre_estacion = Cad2
                 ' Characters not allowed in Windows file names become spaces, so "[Sta/1]" is
                 ' written to "Sta 1.ini".
