@@ -1092,7 +1092,7 @@ L0:
                                 Total_rows = Total_rows + 1
 
 
-                            Else
+                            ElseIf indice < Total_rows Then
                                 ' The difference is taken as an absolute value, so a record up to
                                 ' 30 seconds before or after the row's time counts as the same
                                 ' moment.
@@ -1189,7 +1189,7 @@ L0:
                             If Canales.Contains(canal_buscado) Then
                                 ' A record whose channel is not in the requested group leaves
                                 ' indice_max at -1.
-                                indice_max = ChanelIdToIndex(GrupoCanalesSeleccionados, canal_buscado)
+                                indice_max = Array.IndexOf(Canales, CInt(canal_buscado))
                             End If
                         End If
                     Else
@@ -2783,9 +2783,9 @@ L0:
         If Not i = 0 Then
             '; Separador de horas y minutos que se encuentra en lugaras diferentes
             s_hora = Left(Text, i - 1)
-            ' The minute part is taken with the same width as the hour part, so input is expected
-            ' as HH:MM. For example "08:30" checks hour "08" and minute "30".
-            s_minuto = Right(Text, i - 1)
+            ' The minute part is everything after the separator. For example "08:30" checks hour
+            ' "08" and minute "30".
+            s_minuto = Mid(Text, i + 1)
             If IsNumeric(s_hora) And IsNumeric(s_minuto) Then
                 If Val(s_hora) >= 0 And Val(s_hora) < 24 And Val(s_minuto) >= 0 And Val(s_minuto) < 60 Then
                     CheckTime = True
