@@ -175,6 +175,7 @@ Partial Friend Class Graficas
         informacion_estacion.SetDelimiters(";")
 
         informacion = informacion_estacion.ReadFields()
+        informacion_estacion.Close()
         ' The station is the first field of the first row; CSVToChannelGroup reads the second
         ' field of that same row.
         estacion = informacion(0)
@@ -192,6 +193,7 @@ Partial Friend Class Graficas
         informacion_estacion.SetDelimiters(";")
 
         informacion = informacion_estacion.ReadFields()
+        informacion_estacion.Close()
         agrupacion_canal = informacion(1)
 
         Return agrupacion_canal
@@ -210,6 +212,7 @@ Partial Friend Class Graficas
 		tabla_historicos.Columns.Add(Lang.Translate("Motivo"), System.Type.GetType("System.String"))
 		
 		informacion_estacion = New Microsoft.VisualBasic.FileIO.TextFieldParser(nombre_archivo_csv)
+		Try
 		informacion_estacion.TextFieldType = FileIO.FieldType.Delimited
 		informacion_estacion.SetDelimiters(";")
 		
@@ -243,6 +246,9 @@ Partial Friend Class Graficas
 				End If
 			Next i
 		End While
+		Finally
+			informacion_estacion.Close()
+		End Try
 		
 		dataset_salida.Tables.Add(tabla_historicos)
 		CSVToDataset = dataset_salida
