@@ -57,9 +57,9 @@ Public Class Configurar_posicion_geografica
     End Sub
 
     Private Sub declarar_variable_punto(ByVal Nombre_Estacion As String)
-        ' Spaces become "_" and dots become "$" so a station name can form part of a script
-        ' identifier. Mostrar_alarmas undoes this.
-        Dim nombre_variable As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+        ' Spaces become "_", dots "$" and other signs "$" and their code, so a station name can
+        ' form part of a script identifier. Mostrar_alarmas undoes the first two.
+        Dim nombre_variable As String = StationMaps.id_script(Nombre_Estacion)
         Dim nombre_variable_normal As String = Replace(Nombre_Estacion, " ", "&nbsp;")
         ' ABRE EL FICHERO
         FileOpen(1, Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\select_position.htm", OpenMode.Append)
@@ -247,7 +247,7 @@ Public Class Configurar_posicion_geografica
 
         ' Must build the same identifier as declarar_variable_punto, or the punto_ variable
         ' declared there is not the one assigned here.
-        Dim nombre_variable As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+        Dim nombre_variable As String = StationMaps.id_script(Nombre_Estacion)
         Dim nombre_variable_normal As String = Replace(Nombre_Estacion, " ", "&nbsp;")
 
         ' ABRE EL FICHERO

@@ -4,11 +4,11 @@ Imports System.IO
     Dim SeEstaRedimensionandoVentana As Boolean
 
     Public Sub Actualizar_valores(ByVal Estacion As String, ByVal textoSMS As String)
-        Dim Nombre_estacion As String = Replace(Replace(Estacion, " ", "_"), ".", "$")
+        Dim Nombre_estacion As String = id_script(Estacion)
         Navegador.Document.InvokeScript("cambiar_valores_en_" & Nombre_estacion, New String() {ObtenerValoresHtmlSMS(textoSMS)}) 'Cambiamos los valores en la página web
     End Sub
     Public Sub Pedir_valores_nuevos(ByVal id_estacion As String)
-        Dim Nombre_estacion As String = Replace(Replace(id_estacion, "_", " "), "$", ".")
+        Dim Nombre_estacion As String = nombre_desde_id(id_estacion)
         Dim Estacion_Index = SearchNemos(Nombre_estacion)
         If Nemos(Estacion_Index).MapView(0) >= 0 Then
             EnvioSMS.SendSMS(MakeZReadMsg(Nombre_estacion), Nombre_estacion)
@@ -17,9 +17,23 @@ Imports System.IO
         End If
     End Sub
     Public Sub Mostrar_alarmas(ByVal id_estacion As String)
-        Dim Nombre_estacion As String = Replace(Replace(id_estacion, "_", " "), "$", ".")
+        Dim Nombre_estacion As String = nombre_desde_id(id_estacion)
         StationAlarmsMaps.mostrar_alarmas(Nombre_estacion)
     End Sub
+    Friend Shared Function id_script(ByVal Nombre As String) As String
+        Dim s As String = Replace(Replace(Nombre, " ", "_"), ".", "$")
+        Dim r As New System.Text.StringBuilder
+        For Each c As Char In s
+            If Char.IsLetterOrDigit(c) OrElse c = "_"c OrElse c = "$"c Then r.Append(c) Else r.Append("$" & AscW(c).ToString("X4"))
+        Next
+        Return r.ToString()
+    End Function
+    Private Function nombre_desde_id(ByVal id_estacion As String) As String
+        For i As Integer = 0 To Num_Est - 1
+            If id_script(Nemos(i).Name) = id_estacion Then Return Nemos(i).Name
+        Next
+        Return Replace(Replace(id_estacion, "_", " "), "$", ".")
+    End Function
     Public Sub coordenadas_nueva_estacion(ByVal longitud, ByVal latitud)
 
     End Sub
@@ -40,7 +54,7 @@ Imports System.IO
         FileClose()
     End Sub
     Private Sub declarar_variable_punto(ByVal Nombre_Estacion As String)
-        Dim Nombre_estacion_fichero As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+        Dim Nombre_estacion_fichero As String = id_script(Nombre_Estacion)
         Dim Nombre_estacion_html As String = Replace(System.Net.WebUtility.HtmlEncode(Nombre_Estacion), " ", "&nbsp;")
         FileOpen(1, Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations_maps.htm", OpenMode.Append)
         PrintLine(1, "")
@@ -179,7 +193,7 @@ Imports System.IO
     Private Sub dibujar_punto(ByVal Nombre_Estacion As String, ByVal editable As Boolean, ByVal Latitud As String, ByVal Longitud As String, ByVal num_alarmas As Integer, ByVal HtmlValores As String)
         If Longitud = "" Then Longitud = "0.0"
         If Latitud = "" Then Latitud = "0.0"
-        Dim nombre_estacion_fichero As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+        Dim nombre_estacion_fichero As String = id_script(Nombre_Estacion)
         Dim Nombre_estacion_html As String = Replace(System.Net.WebUtility.HtmlEncode(Nombre_Estacion), " ", "&nbsp;")
         FileOpen(1, Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & ApplicationDataPath & "\stations_maps.htm", OpenMode.Append)
         PrintLine(1, "")
@@ -252,6 +266,7 @@ Imports System.IO
         If hay_estaciones = False Then
             MsgBox(Lang.Translate("No hay ninguna estación con las coordenadas geográficas configuradas.") & vbCrLf & Lang.Translate("Para configurarlas, vaya al apartado Estaciones."))
             Me.Close()
+            Exit Sub
         End If
         declarar_variable_punto(Nemos(Num_Est - 1).Name)
         crear_mapa(True, True, True, False, 2)
@@ -277,7 +292,7 @@ Imports System.IO
     End Sub
     Public Sub Actualizar_alarmas(ByVal Nombre_estacion As String)
         Dim number_of_alarmas As Integer = 0
-        Dim Nombre_estacion_fichero As String = Replace(Replace(Nombre_estacion, " ", "_"), ".", "$")
+        Dim Nombre_estacion_fichero As String = id_script(Nombre_estacion)
         If General.GridNew.RowCount > 0 Then
             For Final = 0 To General.GridNew.RowCount - 1
                 If General.GridNew.Rows(Final).Cells("Estacion").Value = Nombre_estacion And General.GridNew.Rows(Final).Cells("Alarma").Value <> "INFO" Then
@@ -315,7 +330,7 @@ Imports System.IO
         Select Case tipo_de_trama
             Case "#00"
                 Nombre_Estacion = ParseSMS_00(Data, "Estacion")
-                Dim Nombre_estacion_html As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+                Dim Nombre_estacion_html As String = id_script(Nombre_Estacion)
                 Input_Changes = ParseSMS_00(Data, "ED")
                 digital(0) = CDbl(0 <> (Input_Changes And 1))
                 digital(1) = CDbl(0 <> (Input_Changes And 2))
@@ -371,7 +386,7 @@ Imports System.IO
                 & "<p align='center'><font face='Verdana'><font size='1'><b><a href=javascript:window.external.Pedir_valores_nuevos('" & Nombre_estacion_html & "');><img border='0' src='maps/imagenes_puntos/reload.gif' width='14' height='16'>Actualizar valores</a></b></font></p>"
             Case "#02", "#03"
                 Nombre_Estacion = ParseSMS_01(Data, "Estacion")
-                Dim Nombre_estacion_html As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+                Dim Nombre_estacion_html As String = id_script(Nombre_Estacion)
                 Input_Changes = ParseSMS_01(Data, "ED")
                 digital(0) = CDbl(0 <> (Input_Changes And 1))
                 digital(1) = CDbl(0 <> (Input_Changes And 2))
@@ -428,7 +443,7 @@ Imports System.IO
 
             Case "#08"
                 Nombre_Estacion = ParseSMS_08(Data, "Estacion")
-                Dim Nombre_estacion_html As String = Replace(Replace(Nombre_Estacion, " ", "_"), ".", "$")
+                Dim Nombre_estacion_html As String = id_script(Nombre_Estacion)
                 Start = 0
                 Do
                     A(Start) = System.Net.WebUtility.HtmlEncode(Mid(GetField(Data, 3 + Start), 3, 10))
@@ -463,7 +478,7 @@ Imports System.IO
         Dim flows(0 To 7) As Double
         Dim Input_Level As Short
         Dim Nemo_ID As String = SearchNemos(Estacion)
-        Dim Nombre_estacion_html As String = Replace(Replace(Estacion, " ", "_"), ".", "$")
+        Dim Nombre_estacion_html As String = id_script(Estacion)
         If Nemos(Nemo_ID).MapView(0) >= 0 Then
             Dim iter As Integer = 0
             For Start = 0 To 19
