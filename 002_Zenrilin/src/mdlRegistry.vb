@@ -91,7 +91,7 @@ Module mdlRegistry
         Dim sWithNullKeyGoesHere As String = sKeyName
         CreateNewKey(lPredefinedKey, sWithNullKeyGoesHere)
 
-        If vValueSetting = "" Then
+        If vValueSetting Is Nothing OrElse (TypeOf vValueSetting Is String AndAlso CStr(vValueSetting) = "") Then
             ' API doesn't like this, as "null" strings in C are just pointers to NULL.
             vValueSetting = " "
         End If
@@ -150,7 +150,7 @@ Module mdlRegistry
 
             ' handle values that may have been saved as ""
             ' (see SetKeyValue)
-            If vValue = " " Then
+            If TypeOf vValue Is String AndAlso CStr(vValue) = " " Then
                 vValue = ""
             End If
             QueryValue = vValue
@@ -175,7 +175,7 @@ Module mdlRegistry
         Select Case lType
             Case REG_SZ
                 sValue = vValue
-                lRetVal = RegSetValueExString(hKey, sValueName, 0&, lType, sValue, Len(sValue))
+                lRetVal = RegSetValueExString(hKey, sValueName, 0&, lType, sValue, Len(sValue) + 1)
             Case REG_DWORD
                 lValue = vValue
                 lRetVal = RegSetValueExLong(hKey, sValueName, 0&, lType, lValue, 4)
