@@ -17,6 +17,7 @@ Imports System.Text
     Dim SMSCAddres As String
     Dim InitString As String
     Dim NewSMSC As Boolean
+    Dim Stopping As Boolean
     Dim DebugWin As New VentanaDebug
     '************************************************
     Const OCXVersion = "Raltefen Free SMS OCX v2.3 (c) Northwind Devices Ltd. - www.northwind-devices.example"
@@ -778,18 +779,24 @@ CommError:
         ' Each character becomes a 7-bit string and these are packed into octets. A character
         ' at a position that is a multiple of 8 is skipped here because its bits were already
         ' merged into the previous octets, so 8 characters fill 7 octets. After the loop, i
-        ' equals Len(Cadena), and the last character is flushed with its remaining bits.
-        ' Cadena must not be empty, because AscW("") throws, and every character code must
-        ' fall inside the Buffer table.
+        ' equals Len(Cadena), and unless the length is a multiple of 8 (or zero) the last
+        ' character is flushed with its remaining bits. Character codes outside the Buffer
+        ' table are coded as "0000000".
         For i = 1 To Len(Cadena) - 1
             If (i Mod 8) Then
-                bin1 = Buffer(AscW(Mid$(Cadena, i, 1)))
-                bin2 = Buffer(AscW(Mid$(Cadena, i + 1, 1)))
+                bin1 = SeptetOf(Buffer, Mid$(Cadena, i, 1))
+                bin2 = SeptetOf(Buffer, Mid$(Cadena, i + 1, 1))
                 StringToPdu = StringToPdu + bintohex(Microsoft.VisualBasic.Right(bin2, (i Mod 8)) & Microsoft.VisualBasic.Left(bin1, Math.Abs(((i Mod 8) - 8))))
             End If
         Next i
-        bin1 = Buffer(AscW(Mid$(Cadena, i, 1)))
-        StringToPdu = StringToPdu + bintohex(Microsoft.VisualBasic.Left((bin1), Math.Abs((Len(Cadena) Mod 8) - 8)))
+        If (Len(Cadena) Mod 8) Then
+            bin1 = SeptetOf(Buffer, Mid$(Cadena, i, 1))
+            StringToPdu = StringToPdu + bintohex(Microsoft.VisualBasic.Left((bin1), Math.Abs((Len(Cadena) Mod 8) - 8)))
+        End If
+    End Function
+    Private Function SeptetOf(ByVal Table As Object, ByVal Symbol As String) As String
+        If (AscW(Symbol) > UBound(Table)) Then Return "0000000"
+        Return Table(AscW(Symbol))
     End Function
     '************************************************
     Private Sub ReadSMS(ByRef MsgStatus As Short)
@@ -894,8 +901,8 @@ CommError:
     End Sub
     '************************************************
     Private Sub DoDataCall(ByRef Addres As String)
-        LedConect.Image = LED_Rojo.Image
-        LedConect.Image = LED_Parpadeando.Image
+        SetConectLed(LED_Rojo.Image)
+        SetConectLed(LED_Parpadeando.Image)
         Me.TxGsm("ATD" + Addres, 12000)
         If (InStr(RxBuf, "CONNECT") <> 0) Then
             DataConect = True
@@ -905,9 +912,16 @@ CommError:
             RaiseEvent DataCallEvent(Me, New DataCallEventEventArgs(False, RxBuf))
         End If
         If (DataConect) Then
-            LedConect.Image = LED_Rojo.Image
+            SetConectLed(LED_Rojo.Image)
         Else
-            LedConect.Image = LED_Apagado.Image
+            SetConectLed(LED_Apagado.Image)
+        End If
+    End Sub
+    Private Sub SetConectLed(ByVal Img As System.Drawing.Image)
+        If (LedConect.InvokeRequired) Then
+            LedConect.BeginInvoke(New Action(Of System.Drawing.Image)(AddressOf SetConectLed), Img)
+        Else
+            LedConect.Image = Img
         End If
     End Sub
     '************************************************
@@ -1033,7 +1047,7 @@ ChErr:
         ' This runs on its own thread for the control's lifetime. It polls once a second while
         ' comms are disabled and owns all AT-command traffic on GsmCom.
         Static Temp As Short
-        While (True)
+        While (Not Stopping)
             Me.Delay(100)
             If Not (CommsEnabled) Then
                 If (GsmCom.IsOpen) Then GsmCom.Close()
@@ -1078,9 +1092,12 @@ ChErr:
                 Me.RxGsm(500)
                 Me.TxGsm("ATH", 200)
                 Me.Delay(500)
-                GsmCom.Close()
-                Me.Delay(500)
-                GsmCom.Open()
+                Try
+                    GsmCom.Close()
+                    Me.Delay(500)
+                    GsmCom.Open()
+                Catch
+                End Try
                 Continue While
             End If
             GsmStat = GsmStatusCode.GsmInit
@@ -1139,11 +1156,12 @@ ChErr:
                         If (Microsoft.VisualBasic.Left(RxBuf, 5) = "+CSQ:") Then
                             ' The value is read from character 7 up to the comma, so "+CSQ:
                             ' 17,99" gives 17.
-                            GsmRSSI = Val(Microsoft.VisualBasic.Mid$(RxBuf, 7, InStr(RxBuf, ",") - 7))
+                            Dim Level As Short = Val(Microsoft.VisualBasic.Mid$(RxBuf, 7, InStr(RxBuf, ",") - 7))
+                            ' Anything above 31 is shown as no signal. The RSSI progress bar has a
+                            ' Maximum of 31, and LedTimer assigns this value to it directly.
+                            If (Level > 31) Then Level = 0
+                            GsmRSSI = Level
                         End If
-                        ' Anything above 31 is shown as no signal. The RSSI progress bar has a
-                        ' Maximum of 31, and LedTimer assigns this value to it directly.
-                        If (GsmRSSI > 31) Then GsmRSSI = 0
                         If (SMSEnabled) Then
                             Me.ReadSMS(0)
                             Me.ReadSMS(1)
@@ -1263,6 +1281,8 @@ ChErr:
         LedTimer.Enabled = True
     End Sub
     Private Sub Raltefen_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        Stopping = True
+        CommsEnabled = False
         If GsmCom.IsOpen Then GsmCom.Close()
         If LocalCom.IsOpen Then LocalCom.Close()
     End Sub
