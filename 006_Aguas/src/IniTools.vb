@@ -70,10 +70,14 @@ Public Module IniTools
         sBuffer = New String(Chr(0), 32767)
         lSize = GetPrivateProfileSection(sSection, sBuffer, sBuffer.Length, sFileName)
         If lSize > 0 Then
-            sBuffer = sBuffer.Substring(0, lSize - 2).TrimEnd
-            ' Entries arrive as key=value strings separated by nulls. Splitting on both characters
-            ' gives a flat array of key, value, key, value.
-            asKeys = sBuffer.Split(Chr(0), "="c)
+            sBuffer = sBuffer.Substring(0, lSize - 1).TrimEnd
+            ' Entries arrive as key=value strings separated by nulls. Splitting each entry at its
+            ' first equals sign gives a flat array of key, value, key, value.
+            Dim asParts As New List(Of String)
+            For Each sEntry As String In sBuffer.Split(Chr(0))
+                asParts.AddRange(sEntry.Split(New Char() {"="c}, 2))
+            Next
+            asKeys = asParts.ToArray()
         End If
         Return asKeys
     End Function
@@ -90,7 +94,7 @@ Public Module IniTools
         sBuffer = New String(Chr(0), 32767)
         lSize = GetPrivateProfileSectionNames(sBuffer, sBuffer.Length, sFileName)
         If lSize > 0 Then
-            sBuffer = sBuffer.Substring(0, lSize - 2).TrimEnd
+            sBuffer = sBuffer.Substring(0, lSize - 1).TrimEnd
             ' Section names arrive separated by nulls.
             asSections = sBuffer.Split(Chr(0))
         End If
