@@ -27,19 +27,25 @@ Public Class RaltefenModemTests
     End Sub
 
     <Fact>
-    Public Sub AReceivedSmsKeepsItsText()
+    Public Sub AReceivedSmsKeepsItsTextAndOneWithQuotesIsSent()
         Dim Got As String = Nothing
+        Dim Sent As Raltefen.SMSSentEventEventArgs = Nothing
         Using Modem As New Raltefen
             AddHandler Modem.RxSMSEvent, Sub(s, e) Got = e.Texto
+            AddHandler Modem.SMSSentEvent, Sub(s, e) Sent = e
             Modem.GsmCommPort = 41
             Modem.GsmCommSettings = "9600,n,8,1"
             Modem.GsmSMSEnabled = True
             Modem.GsmCommEnabled = True
             WaitFor(Function() Got IsNot Nothing)
+            ' Typographic quotes are outside the 7-bit table.
+            Assert.Equal(CInt(Raltefen.ErrorCodes.CODE_OK), Modem.SendSMS("Nivel " & ChrW(&H201C) & "alto" & ChrW(&H201D), "600111222"))
+            WaitFor(Function() Sent IsNot Nothing)
             Modem.GsmCommEnabled = False
             WaitFor(Function() Modem.GsmStatus = Raltefen.GsmStatusCode.GsmNotPresent)
         End Using
         Assert.Equal("#00240301103000;Depuradora;prueba", Got)
+        Assert.True(Sent.Succes)
     End Sub
 
     <Fact>
