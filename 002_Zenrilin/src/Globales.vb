@@ -1071,8 +1071,8 @@ L0:
                 ' The list of sums ends at the first entry whose first field is empty, and later
                 ' entries are not read.
                 If Hora = "" Then Exit For
-                ' Records come newest first, limited to the Inicio–Final window and to the single
-                ' channel of this entry.
+                ' Records come oldest first (PrimeroMasReciente sorts ascending), limited to the
+                ' Inicio–Final window and to the single channel of this entry.
                 If bd.abrir_historicos(BaseDatos, bd.LecturaEscritura.Lectura, Hora, bd.MetodoOrdenacionBD.PrimeroMasReciente, Inicio.ToString("dd/MM/yyyy"), Inicio.ToString("HH:mm:ss"), Final.ToString("dd/MM/yyyy"), Final.ToString("HH:mm:ss"), New Integer() {Canal_sumas}, "") Then
 
                     Do
@@ -1170,7 +1170,7 @@ L0:
                     End If
                 Next
                 retorno_set.Tables("Historicos").BeginLoadData()
-                ' Records are read newest first, so records sharing a timestamp arrive next to
+                ' Records are read oldest first, so records sharing a timestamp arrive next to
                 ' each other and fill one row.
                 Do
                     fecha = CDate(bd.obtener_dato_BD(BaseDatos, "Fecha"))
