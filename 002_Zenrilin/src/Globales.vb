@@ -1035,7 +1035,7 @@ L0:
         Dim retorno_set As New DataSet
         Dim Tiempo_relativo As TimeSpan
         Dim Tiempo_relativo_segundos As Double
-        Dim Hora As String
+        Dim Estacion_suma As String
         Dim fecha As Date
         Dim nemo_index As Short
         Dim nuevo_motivo As Boolean
@@ -1060,20 +1060,19 @@ L0:
             retorno_set.Tables("Historicos").Columns.Add(Lang.Translate("Motivo"), Type.GetType("System.String"))
             retorno_set.Tables("Historicos").Columns.Add(Lang.Translate("Sumas"), Type.GetType("System.Single"))
             retorno_set.Tables("Historicos").BeginLoadData()
-            ' Each Sumas entry is a comma-separated record. Field 1 goes into Hora, field 2 is the
-            ' channel and field 3 is the sign. Only the first MAX_SUMAS entries are read.
+            ' Each Sumas entry is a comma-separated record. Field 1 is the station, field 2 the
+            ' channel and field 3 the sign. Only the first MAX_SUMAS entries are read.
             For i = 0 To MAX_SUMAS - 1
                 indice = 0
-                ' The value held in Hora is what abrir_historicos receives as the name to open.
-                Hora = GetField(Nemos(nemo_index).Sumas(i), 1)
+                Estacion_suma = GetField(Nemos(nemo_index).Sumas(i), 1)
                 Canal_sumas = Val(GetField(Nemos(nemo_index).Sumas(i), 2))
                 Motivo = GetField(Nemos(nemo_index).Sumas(i), 3)
                 ' The list of sums ends at the first entry whose first field is empty, and later
                 ' entries are not read.
-                If Hora = "" Then Exit For
+                If Estacion_suma = "" Then Exit For
                 ' Records come oldest first (PrimeroMasReciente sorts ascending), limited to the
                 ' Inicio–Final window and to the single channel of this entry.
-                If bd.abrir_historicos(BaseDatos, bd.LecturaEscritura.Lectura, Hora, bd.MetodoOrdenacionBD.PrimeroMasReciente, Inicio.ToString("dd/MM/yyyy"), Inicio.ToString("HH:mm:ss"), Final.ToString("dd/MM/yyyy"), Final.ToString("HH:mm:ss"), New Integer() {Canal_sumas}, "") Then
+                If bd.abrir_historicos(BaseDatos, bd.LecturaEscritura.Lectura, Estacion_suma, bd.MetodoOrdenacionBD.PrimeroMasReciente, Inicio.ToString("dd/MM/yyyy"), Inicio.ToString("HH:mm:ss"), Final.ToString("dd/MM/yyyy"), Final.ToString("HH:mm:ss"), New Integer() {Canal_sumas}, "") Then
 
                     Do
                         ' Fila is 1 for each record and is set to 0 only when the row index moves
