@@ -1185,11 +1185,8 @@ L0:
                             ' A channel that does not appear in DefView gives -1 here.
                             indice_max = Array.FindIndex(Nemos(nemo_index).DefView, Function(s) s = canal_buscado)
                         Else
-                            If Canales.Contains(canal_buscado) Then
-                                ' A record whose channel is not in the requested group leaves
-                                ' indice_max at -1.
-                                indice_max = Array.IndexOf(Canales, CInt(canal_buscado))
-                            End If
+                            ' A record whose channel is not in the requested group gives -1.
+                            indice_max = Array.IndexOf(Canales, CInt(canal_buscado))
                         End If
                     Else
                         indice_max = 0
