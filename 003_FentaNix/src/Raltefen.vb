@@ -17,7 +17,6 @@ Imports System.Text
     Dim SMSCAddres As String
     Dim InitString As String
     Dim NewSMSC As Boolean
-    Dim Stopping As Boolean
     Dim DebugWin As New VentanaDebug
     '************************************************
     Const OCXVersion = "Raltefen Free SMS OCX v2.3 (c) Northwind Devices Ltd. - www.northwind-devices.example"
@@ -1047,7 +1046,7 @@ ChErr:
         ' This runs on its own thread for the control's lifetime. It polls once a second while
         ' comms are disabled and owns all AT-command traffic on GsmCom.
         Static Temp As Short
-        While (Not Stopping)
+        While (Not IsDisposed)
             Me.Delay(100)
             If Not (CommsEnabled) Then
                 If (GsmCom.IsOpen) Then GsmCom.Close()
@@ -1281,7 +1280,6 @@ ChErr:
         LedTimer.Enabled = True
     End Sub
     Private Sub Raltefen_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Stopping = True
         CommsEnabled = False
         If GsmCom.IsOpen Then GsmCom.Close()
         If LocalCom.IsOpen Then LocalCom.Close()
