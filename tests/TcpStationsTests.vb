@@ -78,6 +78,19 @@ Public Class TcpStationsTests
     End Sub
 
     <Fact>
+    Public Sub AStationThatHangsUpInTheMiddleOfAFrameIsLetGo()
+        Using Estacion As New TcpClient("127.0.0.1", CInt(GetSetting(MANUFACTURER, PNAME, "TCPIPPort")))
+            Dim Flujo = Estacion.GetStream()
+            ' Zenrilin asks for the name; the answer stops before its carriage return.
+            While Flujo.ReadByte() <> 13 : End While
+            Flujo.Write(Text.Encoding.ASCII.GetBytes("#12;BC"), 0, 6)
+        End Using
+        Dim W = Stopwatch.StartNew()
+        While Enlace.ConnectedClients > 0 And W.ElapsedMilliseconds < 10000 : Threading.Thread.Sleep(50) : End While
+        Assert.Equal(0, Enlace.ConnectedClients)
+    End Sub
+
+    <Fact>
     Public Sub AStationNotConfiguredIsHungUpOnWithNothingStored()
         Assert.True(Llamar("Pozo Ajeno"))
         Assert.Empty(Historicos("Pozo Ajeno"))

@@ -1659,7 +1659,8 @@ error_cerrar_lector:
                     If datosLeidos2 = "#" Then
                         datosLeidos = "#"
                         While (True)
-                            cauceDatos.Read(bytesLeidos, 0, bytesLeidos.Length)
+                            ' A closed link reads no byte: the frame ends there, as on a time-out.
+                            If cauceDatos.Read(bytesLeidos, 0, bytesLeidos.Length) = 0 Then Exit While
                             datosLeidos2 = codificacion_caracteres_tcpip.GetString(bytesLeidos)
                             If datosLeidos2 = Chr(13) Then
                                 addToLog("RxSocket: " & datosLeidos)
