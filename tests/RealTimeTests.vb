@@ -8,8 +8,9 @@ Imports Zenrilin
 ' reads the pipe in its place.
 Public Class RealTimeTests
 
-    <Fact>
-    Public Sub ALocalSessionSendsNamesUnitsValuesAndTheClose()
+    ' A session of Duracion ms. With Tarde the test's reader comes only after T_Real has stopped
+    ' waiting for it and has read the station's values once.
+    Private Function Sesion(ByVal Tarde As Boolean, ByVal Duracion As Integer) As String()
         MANUFACTURER = "ZenrilinTests" : PNAME = "RealTime" : NEMOS_ALIAS = "ERA-240"
         ApplicationDataPath = "\ZenrilinTests\RealTime" & Process.GetCurrentProcess().Id
         Dim Carpeta = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ApplicationDataPath.Replace("\", "/")
@@ -25,6 +26,7 @@ Public Class RealTimeTests
             RealTime.Initialize()
             Zenrilin.My.MyProject.Forms.Comms.Raltefen.LocalCommPort = 43
             Dim Lector = Task.Run(Sub()
+                                      While Tarde And RealTime.AnalogIn(0) = 0 : Threading.Thread.Sleep(50) : End While
                                       Using Cliente As New NamedPipeClientStream(".", T_Real.NOMBRE_PIPE, PipeDirection.InOut)
                                           Cliente.Connect(20000)
                                           Lineas = New StreamReader(Cliente, Text.Encoding.Unicode).ReadToEnd().Split(CChar(vbLf))
@@ -35,8 +37,8 @@ Public Class RealTimeTests
                 GetType(T_Real).GetField("Estacion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Ventana, "Depuradora")
                 Ventana.OptionLocal.Checked = True
                 Ventana.ListaSinopticos.SelectedItem = "Lector"
-                ' "Terminar comunicación" is pressed 3 s into the session, from the window's own loop.
-                Dim Parar As New Windows.Forms.Timer With {.Interval = 3000}
+                ' "Terminar comunicación" is pressed from the window's own loop.
+                Dim Parar As New Windows.Forms.Timer With {.Interval = Duracion}
                 AddHandler Parar.Tick, Sub() Ventana.StopBut_Click(Nothing, Nothing)
                 Parar.Start()
                 Ventana.StartBut.PerformClick()
@@ -49,12 +51,25 @@ Public Class RealTimeTests
             Socat.Kill() : Socat.WaitForExit()
             File.Delete("COM43") : Directory.Delete(Carpeta, True)
         End Try
+        Return Lineas
+    End Function
+
+    <Fact>
+    Public Sub ALocalSessionSendsNamesUnitsValuesAndTheClose()
+        Dim Lineas = Sesion(False, 3000)
         ' Names and units come first, then the values the station gave, and the close at the end.
         Assert.Equal("Depuradora|2|21:Bomba;22:D1;23:D2;24:D3;25:D4;26:D5;27:D6;28:D7;", Lineas(0))
         Assert.Contains("Depuradora|3|0:m;1:;2:;3:;", Lineas)
         Assert.Contains("Depuradora|0|0:" & CSng(2.45).ToString("R") & ";1:0;2:0;3:0;", Lineas)
         Assert.Contains("Depuradora|0|21:1;22:0;23:0;24:0;25:0;26:0;27:0;28:0;", Lineas)
         Assert.Equal({"Depuradora|1|20:---;", ""}, Lineas.Skip(Lineas.Length - 2))
+    End Sub
+
+    <Fact>
+    Public Sub ADisplayProgramThatConnectsAfterTheWaitStillGetsNamesAndUnits()
+        Dim Lineas = Sesion(True, 14000)
+        Assert.Contains("Depuradora|2|21:Bomba;22:D1;23:D2;24:D3;25:D4;26:D5;27:D6;28:D7;", Lineas)
+        Assert.Contains("Depuradora|3|0:m;1:;2:;3:;", Lineas)
     End Sub
 
 End Class

@@ -214,8 +214,9 @@ Friend Class T_Real
         ' This loop runs on the UI thread. Only the DoEvents at the end lets StopBut_Click run and
         ' set StopComs.
         Do 'Realtime loop
-            ' Names and units are sent once per session. If ReadIOParameter fails, LoadText stays
-            ' False and the send is retried on the next pass.
+            ' Names and units are sent once per session. If ReadIOParameter fails, or the display
+            ' program has not connected yet, LoadText stays False and the send is retried on the
+            ' next pass.
             If Not CurrentCom.LoadText Then 'We send all the names right now
                 If Comms.ReadIOParameter(CurrentCom.Modelo, OptionLocal.Checked) Then 'We retrieve the names
                     CurrentCom.LoadText = True
@@ -224,7 +225,7 @@ Friend Class T_Real
                     For i As Integer = 0 To 7
                         mensaje &= (CERO_INT + i + 21).ToString & ":" & ChanelIdToName(CurrentCom.Estacion, CERO_INT + i + 21) & ";"
                     Next i
-                    EnviarMensajeCliente(mensaje)
+                    If Not EnviarMensajeCliente(mensaje) Then CurrentCom.LoadText = False
 
                     'enviar nombres de las temperaturas
                     mensaje = Me.Estacion & "|" & tipos_mensaje.ENVIO_NOMBRES & "|"
