@@ -88,6 +88,15 @@ Public Class GsmJobsTests
         End Using
         WaitFor(Function() F.Histor.Grid.RowCount > 0)
         Assert.True(F.Histor.Visible)
+        ' Exportar cancelled leaves a file of the station's name as it was.
+        Dim Previo = Path.Combine(Environment.CurrentDirectory, Estacion & ".csv")
+        File.WriteAllText(Previo, "previo")
+        Try
+            Responder(DialogResult.Cancel, AddressOf F.Histor.ExportBut.PerformClick)
+            Assert.Equal("previo", File.ReadAllText(Previo))
+        Finally
+            File.Delete(Previo)
+        End Try
         ' A range without records disables Exportar again.
         F.Histor.FromDate.Value = #1/1/2020# : F.Histor.ToDate.Value = #1/2/2020#
         Responder(DialogResult.OK, Sub()

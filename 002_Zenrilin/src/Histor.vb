@@ -414,7 +414,8 @@ Salir:
         CommonDialogSave.FilterIndex = 1
         CommonDialogSave.OverwritePrompt = True
         CommonDialogSave.FileName = Estacion & ".csv"
-        CommonDialogSave.ShowDialog()
+        ' Cancel keeps the station's file name in FileName, so it ends the export here.
+        If CommonDialogSave.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Fichero_salida = CommonDialogSave.FileName
         If Fichero_salida <> "" Then
             ' The dialog has already asked before overwriting, so an existing file is removed and
