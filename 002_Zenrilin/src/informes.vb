@@ -155,8 +155,8 @@ Friend Class Informes
 		Parameters.Estacion = Estacion
 		' The range covers whole days, from 00:00:00 of FromDate to 23:59:59 of ToDate. Equal
 		' dates give one full day.
-		Parameters.Inicio = CDate(FromDate.Value.Date.ToString("dd/MM/yyyy") & " " & "00:00:00")
-		Parameters.Final = CDate(ToDate.Value.Date.ToString("dd/MM/yyyy") & " " & "23:59:59")
+		Parameters.Inicio = FromDate.Value.Date
+		Parameters.Final = ToDate.Value.Date.Add(New TimeSpan(23, 59, 59))
 		' Checked before the save dialog opens, so a bad range never asks for a file.
 		If (Parameters.Inicio > Parameters.Final) Then
 			MsgBox(Lang.Translate("La fecha de inicio ha de ser anterior a la fecha final"))
@@ -577,7 +577,7 @@ Friend Class Informes
 			'=======================================================================
 			If abrir_sms(LocalBD, LecturaEscritura.Lectura, Estacion, _
 						 MetodoOrdenacionBD.PrimeroMasReciente, ModoLecturaSMS.Todos, _
-						 CStr(Inicio.Date), "00:00:00", CStr(Final.Date), "23:59:59") Then
+						 Inicio.ToString("dd/MM/yyyy"), "00:00:00", Final.ToString("dd/MM/yyyy"), "23:59:59") Then
 
 				Do
 					dato = obtener_dato_BD(LocalBD, "Dato")
