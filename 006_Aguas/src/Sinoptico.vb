@@ -173,7 +173,8 @@ Public Class Sinoptico
             ' A station counts as configured only when its INI section has a non-empty NAME key.
             ' Otherwise the channels stay at their defaults and the warning is shown.
             If IniTools.GetFromINI(Estacion, "NAME", Application.StartupPath & "\" & Path.GetFileNameWithoutExtension(Application.ExecutablePath) & ".ini") <> "" Then
-                leer_configuracion_estacion_ini()
+                ' This runs on the pipe thread; the gauge's limits are set on the window's thread.
+                Me.Invoke(New MethodInvoker(AddressOf leer_configuracion_estacion_ini))
             End If
         End If
         ' The type field is converted implicitly to Integer. A non-numeric field throws, which
