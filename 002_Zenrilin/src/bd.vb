@@ -186,11 +186,17 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         'Iniciamos una transacción segun el modo
         If escritura = LecturaEscritura.Escritura Then
             ' In write mode no reader is opened here. All later inserts on this connection run
-            ' inside this transaction until cerrar_base_datos_historicos commits it.
-            base_datos.transaccion = base_datos.SQLconnect.BeginTransaction
-            resultado_query = True
+            ' inside this transaction until cerrar_base_datos_historicos commits it. A database
+            ' that could not be opened gives False, with the error logged.
+            Try
+                base_datos.transaccion = base_datos.SQLconnect.BeginTransaction
+                resultado_query = True
+            Catch ex
+                addToLog(ex.ToString)
+            End Try
         Else
-            resultado_query = base_datos.SQLreader.HasRows
+            ' A failed open, query or lock wait leaves no reader: no rows.
+            resultado_query = base_datos.SQLreader IsNot Nothing AndAlso base_datos.SQLreader.HasRows
         End If
 
         Return resultado_query
@@ -323,10 +329,14 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
         End Try
 
         If escritura = LecturaEscritura.Escritura Then
-            base_datos.transaccion = base_datos.SQLconnect.BeginTransaction
-            resultado_query = True
+            Try
+                base_datos.transaccion = base_datos.SQLconnect.BeginTransaction
+                resultado_query = True
+            Catch ex
+                addToLog(ex.ToString)
+            End Try
         Else
-            resultado_query = base_datos.SQLreader.HasRows
+            resultado_query = base_datos.SQLreader IsNot Nothing AndAlso base_datos.SQLreader.HasRows
         End If
 
         Return resultado_query
@@ -375,6 +385,9 @@ Optional ByRef fecha2 As String = "", Optional ByRef hora2 As String = "00:00:00
             Catch ex As Exception
                 addToLog(ex.ToString)
             End Try
+        ElseIf base_datos.SQLreader IsNot Nothing Then
+            base_datos.SQLreader.Close()
+            base_datos.SQLconnect.Close()
         End If
         addToLog("Base de datos de sms cerrada")
     End Sub
