@@ -47,6 +47,29 @@ Public Class StartTests
         Assert.Equal(12.5, CDbl(obtener_dato_BD(Db, "Dato")))
         Assert.Equal(New Date(2026, 3, 4, 5, 6, 7), obtener_dato_BD(Db, "Fecha"))
         cerrar_base_datos_historicos(Db)
+
+        ' An alarm list closed before its last row keeps no later alarm out.
+        For Each Dato In {"#FF1", "#FF2", "#FF3"}
+            If Dato = "#FF3" Then Db = New bd.BaseDatos : Assert.True(abrir_sms(Db, LecturaEscritura.Lectura, "Depósito")) : cerrar_base_datos_sms(Db)
+            Db = New bd.BaseDatos
+            Assert.True(abrir_sms(Db, LecturaEscritura.Escritura))
+            add_sms_bd(Db, 0, "Depósito", "600111222", New Date(2026, 3, 4), 2, 0, Dato)
+            cerrar_base_datos_sms(Db)
+        Next
+        Dim Alarmas As New List(Of String)
+        Db = New bd.BaseDatos
+        If abrir_sms(Db, LecturaEscritura.Lectura, "Depósito") Then
+            Do : Alarmas.Add(obtener_dato_BD(Db, "Dato")) : Loop While fila_siguiente_sms(Db)
+        End If
+        cerrar_base_datos_sms(Db)
+        Assert.Equal({"#FF1", "#FF2", "#FF3"}, Alarmas)
+
+        ' A file that is not a database gives no rows and no transaction, with the error logged.
+        For Each Fichero In {"historicos.db3", "sms.db3"}
+            IO.File.WriteAllText(IO.Path.Combine(Carpeta, Fichero), New String("x"c, 1024))
+        Next
+        Assert.False(abrir_historicos(New bd.BaseDatos, LecturaEscritura.Lectura, "Depósito"))
+        Assert.False(abrir_sms(New bd.BaseDatos, LecturaEscritura.Escritura))
     End Sub
 
     <Fact>
@@ -78,12 +101,20 @@ Public Class StartTests
             Nueva.TextNueva.Text = "clave" : Nueva.TextRepetir.Text = "clave"
             Nueva.OKBut.PerformClick()
         End Using
-        Assert.Equal("clave", GetSetting(MANUFACTURER, PNAME, "Pass", ""))
+        ' The settings keep no readable password.
+        Assert.DoesNotContain("clave", GetSetting(MANUFACTURER, PNAME, "Pass", ""))
+        Assert.NotEqual("", GetSetting(MANUFACTURER, PNAME, "Pass", ""))
         Using Pregunta As New PassIntro
             Pregunta.Show()
             Pregunta.TextPass.Text = "clave"
             Pregunta.OKBut.PerformClick()
             Assert.True(Pregunta.CheckPass())
+        End Using
+        Using Pregunta As New PassIntro
+            Pregunta.Show()
+            Pregunta.TextPass.Text = "Clave"
+            Pregunta.OKBut.PerformClick()
+            Responder(DialogResult.OK, Sub() Assert.False(Pregunta.CheckPass()))
         End Using
     End Sub
 

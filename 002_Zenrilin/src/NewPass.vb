@@ -18,14 +18,14 @@ Friend Class NewPass
         Pass = GetSetting(MANUFACTURER, PNAME, "Pass", "")
 
         If Pass <> "" Then
-            If TextAntigua.Text <> Pass Then
+            If Not PassIntro.Coincide(TextAntigua.Text, Pass) Then
                 MsgBox(Lang.Translate("La contraseña no es correcta"))
                 Exit Sub
             End If
         End If
 
         If TextNueva.Text = TextRepetir.Text Then
-            SaveSetting(MANUFACTURER, PNAME, "Pass", TextNueva.Text)
+            SaveSetting(MANUFACTURER, PNAME, "Pass", If(TextNueva.Text = "", "", PassIntro.Resumen(TextNueva.Text)))
         Else
             MsgBox(Lang.Translate("Introduzca de nuevo la contraseña"))
             TextNueva.Text = ""
